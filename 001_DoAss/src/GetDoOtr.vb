@@ -374,7 +374,7 @@ Module GetDoOtr
         ' yesterday's.
         tmpDate = DateAdd("d", nums, Now())
         ' Right("00" & n, 2) zero-pads, so month 3 becomes "03".
-        FileNameFN = Year(tmpDate) & "-" & Right("00" & Month(tmpDate), 2) & "-" & Right("00" & Day(tmpDate), 2) & ".txt"
+        FileNameFN = Year(tmpDate) & "-" & Right("00" & Month(tmpDate), 2) & "-" & Right("00" & DateAndTime.Day(tmpDate), 2) & ".txt"
     End Function
 
 End Module

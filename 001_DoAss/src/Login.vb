@@ -242,7 +242,7 @@ Public Class Login
     Private Sub ShowUpdata(ByVal sh As String)
         '让线程跑到主进程上
         Me.Hide()
-        UpData.Show()
+        Call New UpData.Form1().Show()
     End Sub
 
     Private Sub MyBtnList1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBtnList1.Load

@@ -389,4 +389,83 @@ Module Module1
     End Function
 
 
+    Public CpList() As String '登录返回的后缀价格表：后缀|价格(分)|后缀|价格...
+    Public WenStr As String = "" '已查询过的词条 |词|
+    Private YiCiMutex As Threading.Mutex
+    Private SaveLock As New Object
+    Sub YiCI(ByVal f As Form)
+        '程序只运行一次
+        If YiCiMutex IsNot Nothing Then Exit Sub
+        Dim IsNew As Boolean
+        YiCiMutex = New Threading.Mutex(True, "DoAss." & f.Name, IsNew)
+        If Not IsNew Then MsgBox("域名助理已经在运行中") : End
+    End Sub
+    Sub NoVIP(ByVal Tit As String, ByVal Info As String)
+        If SoftBuy = False Then MsgBox("非VIP用户不能" & Info & "，请支持原创作者，请支持国产软件。", MsgBoxStyle.Information, Tit)
+    End Sub
+    Sub SaveCsv(ByVal path As String, ByVal Name As String, ByVal Num As Integer, ByVal CutNum As Integer, ByVal str As String)
+        '付费用户保存结果，每 CutNum 条另存一个文件
+        If SoftBuy = False Then Exit Sub
+        Dim nSave As New SaveText(path, Name & "-" & Int(Num / CutNum) & ".csv", Replace(str, "|", ","))
+        SyncLock SaveLock
+            nSave.SaveApp()
+        End SyncLock
+    End Sub
+    Function ReplaceLR(ByVal str As String, ByVal sp As String) As String
+        '合并重复的分隔符并去掉两端的分隔符
+        While InStr(str, sp & sp) <> 0
+            str = Replace(str, sp & sp, sp)
+        End While
+        If Left(str, Len(sp)) = sp Then str = Mid(str, Len(sp) + 1)
+        If Right(str, Len(sp)) = sp Then str = Left(str, Len(str) - Len(sp))
+        Return str
+    End Function
+    Function ReplaceC(ByVal str As String, ByVal sp As String) As String
+        '去掉重复项
+        Dim ReStr As String = sp
+        For Each s As String In Split(ReplaceLR(str, sp), sp)
+            If InStr(ReStr, sp & s & sp) = 0 Then ReStr = ReStr & s & sp
+        Next
+        Return ReplaceLR(ReStr, sp)
+    End Function
+    Function ReplaceAb(ByVal str As String) As String
+        '标点、空白等非字母数字汉字的字符都换成逗号
+        Return System.Text.RegularExpressions.Regex.Replace(str, "[^0-9A-Za-z\u4e00-\u9fa5]+", ",")
+    End Function
+    Function ThisReplaceStr(ByVal str As String) As String
+        '把 | 、空白、中文逗号等分隔的列表统一成逗号分隔
+        str = System.Text.RegularExpressions.Regex.Replace(str, "[|\s，;；]+", ",")
+        Return ReplaceLR(str, ",")
+    End Function
+    Function ReplaceK(ByVal str As String) As String
+        '把规则标签换成 [a,b,c] 列表
+        Dim Zm As String = "a,b,c,d,e,f,g,h,i,j,k,l,m,n,o,p,q,r,s,t,u,v,w,x,y,z"
+        Dim Sz As String = "0,1,2,3,4,5,6,7,8,9"
+        If P2 = "" Then SetPinYin()
+        str = Replace(str, "[数字]", "[" & Sz & "]")
+        str = Replace(str, "[字母]", "[" & Zm & "]")
+        str = Replace(str, "[随机]", "[" & Zm & "," & Sz & "]")
+        str = Replace(str, "[声母]", "[b,p,m,f,d,t,n,l,g,k,h,j,q,x,zh,ch,sh,r,z,c,s,y,w]")
+        str = Replace(str, "[韵母]", "[a,o,e,i,u,v,ai,ei,ui,ao,ou,iu,ie,ve,er,an,en,in,un,vn,ang,eng,ing,ong]")
+        str = Replace(str, "[两位单拼]", "[" & P2 & "]")
+        str = Replace(str, "[三位单拼]", "[" & P3 & "]")
+        str = Replace(str, "[两位单词]", "[" & E2 & "]")
+        str = Replace(str, "[三位单词]", "[" & E3 & "]")
+        str = Replace(str, "[四位单词]", "[" & E4 & "]")
+        Return str
+    End Function
+    Function GetCnIsReg(ByVal Domain As String) As String
+        If InStr(New domain(Domain).DoMainIsReg(), "已经注册") > 0 Then Return "reg"
+        Return "no"
+    End Function
+    Function URLEncoding(ByVal str As String) As String
+        Return Uri.EscapeDataString(str)
+    End Function
+    Function blnFileExist(ByVal strFile As String) As Boolean
+        Return File.Exists(strFile)
+    End Function
+    Sub BulidFord(ByVal strPath As String)
+        '上级目录存在时建立目录
+        If Directory.Exists(Path.GetDirectoryName(strPath)) Then Directory.CreateDirectory(strPath)
+    End Sub
 End Module

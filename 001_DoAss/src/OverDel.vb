@@ -216,6 +216,17 @@ Partial Public Class OverDel
 
     End Sub
 
+    Private Sub RunallTH(ByVal path As String)
+        '整理下载的列表：按类型、后缀、长度筛选后逐个查询
+        Dim DoLen As Integer = SetDolen + 2
+        If SetDolen = 11 Then DoLen = 100
+        Dim DoTxt As String = Replace(Replace(GetTxt(path), vbCr, ""), vbLf, ",")
+        NowSel = New SelectDomain(DoTxt, SetDoTyp, GetDoCom(SetDoCom), DoLen)
+        AddHandler NowSel.MyEvent, AddressOf NowSel_MyEvent
+        GetTH = New System.Threading.Thread(AddressOf NowSel.RunSel)
+        GetTH.Start()
+    End Sub
+
     Private Sub NowSel_MyEvent(ByVal re As String)
         Try
             ' "RunOver" marks the end of the list. Every other message is one domain, and each

@@ -26,6 +26,7 @@ Public Class RobDomain
     Dim xuuprice As Integer = 0
     Dim SelectDomain As String = ""
     Dim RobLog As String = ""
+    Dim SelDo As String = ""
     Dim MyDelegate As Threading.ThreadStart
     Dim MyThread As Threading.Thread
     Delegate Sub DelegateHandler(ByVal str As String)

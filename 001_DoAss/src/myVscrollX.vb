@@ -167,7 +167,7 @@ Public Class myVscrollX
             Case "qiangzhu"
                 NowBtnId = ShowHideForm(Me.NowShowForm, RobDomain, 9)
             Case "RDelete"
-                NowBtnId = ShowHideForm(Me.NowShowForm, ReadyDel, 7)
+                NowBtnId = ShowHideForm(Me.NowShowForm, OverDel, 7)
             Case "Rule"
                 NowBtnId = ShowHideForm(Me.NowShowForm, RuleDo, 2)
             Case "Wenben"
@@ -191,7 +191,7 @@ Public Class myVscrollX
             Case CStr(5)
                 Me.EnglishAct.MyMouseN_Pic = My.Resources.LeftBtn05C
             Case CStr(6)
-                Me.BaiduAct.MyMouseN_Pic = My.Resources.LeftBtn06C
+                Me.BaiduAct.MyMouseN_Pic = My.Resources.LeftBtn21C
             Case CStr(7)
                 Me.RDelete.MyMouseN_Pic = My.Resources.LeftBtn07C
             Case CStr(8)
@@ -203,8 +203,8 @@ Public Class myVscrollX
             Case CStr(11)
                 Me.Caiwu.MyMouseN_Pic = My.Resources.LeftBtn11C
             Case CStr(12)
-                Me.Dolist.MyMouseN_Pic = My.Resources.LeftBtn21C
-            Case CStr(12)
+                Me.Dolist.MyMouseN_Pic = My.Resources.LeftBtn12C
+            Case CStr(13)
                 Me.Wenben.MyMouseN_Pic = My.Resources.LeftBtn20C
         End Select
     End Sub

@@ -9,12 +9,6 @@ Public Class pinyin
     Dim PinSelSel As String
     Dim PinSelSel1 As String
     Dim PinSelSel2 As String
-    Dim P0 As String
-    Dim P1 As String
-    Dim P2 As String
-    Dim P3 As String
-    Dim P4 As String
-    Dim P5 As String
     Dim IsABAB As Boolean
 
     Dim MyDelegate As ThreadStart
@@ -73,30 +67,7 @@ Public Class pinyin
             End With
         End With
 
-        P0 = "ao,ang,an,ai,a,bu,bo,bing,bin,bie,biao,bi,beng,ben,bei,bao,bang,ban,bai,ba,cuo,cun,cui,cuan,cu,cou,cong,ci,chuo,chun,chui,chuang,chuan,chuai,chua,chu,chou,chong,"
-        P0 &= "chi,cheng,chen,che,chao,chang,chan,chai,cha,ceng,cen,cei,ce,cao,cang,can,cai,ca,duo,dun,dui,duan,du,dou,dong,diu,ding,die,diao,dian,dia,di,deng,dei,"
-        P0 &= "den,de,dao,dang,dan,dai,da,er,eng,en,ei,e,fu,fou,fo,feng,fen,fei,fang,fan,fa,guo,gun,gui,guang,guan,guai,gua,gu,gou,gong,geng,gen,gei,ge,gao,gang,gan,gai,ga,huo,hun,hui,huang,"
-        P0 &= "huan,huai,hua,hu,hou,hong,heng,hen,hei,he,hao,hang,han,hai,ha,jun,jue,juan,ju,jiu,jiong,jing,jin,jie,jiao,jiang,jian,jia,ji,jun,jue,juan,ju,jiu,jiong,jing,jin,jie,jiao,jiang,jian,"
-        P0 &= "jia,ji,kuo,kun,kui,kuang,kuan,kuai,kua,ku,kou,kong,keng,ken,ke,kao,kang,kan,kai,ka,luo,lun,lve,lue,luan,lv,lu,lou,long,liu,ling,lin,lie,"
-        P0 &= "liao,liang,lian,lia,li,leng,lei,le,lao,lang,lan,lai,la,mu,mou,mo,miu,ming,min,mie,miao,mian,mi,meng,men,mei,me,mao,mang,man,mai,ma,m,nun,"
-        P0 &= "nuo,nve,nuan,nv,nu,nou,nong,niu,ning,nin,nie,niao,niang,nian,ni,ng,neng,nen,nei,ne,nao,"
-        P0 &= "nang , nan, nai, na, ou, o, pu, pou, po, ping, pin, pie, piao, pian, pi, peng, pen, pei, pao, pang, pan, pai, pa, qun, que, quan, qu, "
-        P0 &= "qiu , qiong, qing, qin, qie, qiao, qiang, qian, qia, qi, ruo, run, rui, ruan, ru, rou, rong, ri, reng, ren, re, rao, rang, ran, suo, "
-        P0 &= "sun, sui, suan, su, sou, song, si, shuo, shun, shui, shuang, shuan, shuai, shua, shu, shou, shi, sheng, shen, shei, she, shao, shang, "
-        P0 &= "shan, shai, sha, seng, sen, se, sao, sang, san, sai, sa, tuo, tun, tui, tuan, tu, tou, tong, ting, tie, tiao, tian, ti, teng, te, tao, "
-        P0 &= "tang, Tan, tai, ta, wu, wo, weng, wen, wei, wang, wan, wai, wa, xun, xue, xuan, xu, xiu, xiong, xing, xin, xie, xiao, xiang, xian, xia, "
-        P0 &= "xi, yun, yue, yuan, yu, you, yong, yo, ying, yin, yi, ye, yao, yang, yan, ya, zuo, zun, zui, zuan, zu, zou, zong, zi, zhuo, zhun, zhui, "
-        P0 &= "zhuang, zhuan, zhuai, zhua, zhu, zhou, zhong, zhi, zheng, zhen, zhei, zhe, zhao, zhang, zhan, zhai, zha, zeng, zen, zei, ze, zao, zang, "
-        P0 &= "zan, zai, za,"
-        ' Later parts of P0 are written with ", " separators. Removing the spaces keeps every
-        ' syllable free of blanks.
-        P0 = Replace(P0, " ", "")
-        ' P1..P5 group syllables by length: one letter, two, three, four, and five or six.
-        P1 = "a,e,m,o"
-        P2 = "ao,an,ai,bu,bo,bi,ba,cu,ci,ce,ca,du,di,de,da,er,en,ei,fu,fo,fa,gu,ge,ga,hu,he,ha,ju,ji,ju,ji,ku,ke,ka,lv,lu,li,le,la,mu,mo,mi,me,ma,nv,nu,ni,ng,ne,na,ou,pu,po,pi,pa,qu,qi,ru,ri,re,su,si,se,sa,tu,ti,te,ta,wu,wo,wa,xu,xi,yu,yo,yi,ye,ya,zu,zi,ze,za"
-        P3 = "ang,bin,bie,ben,bei,bao,ban,bai,cuo,cun,cui,cou,chu,chi,che,cha,cen,cei,cao,can,cai,duo,dun,dui,dou,diu,die,dia,dei,den,dao,dan,dai,eng,fou,fen,fei,fan,guo,gun,gui,gua,gou,gen,gei,gao,gan,gai,huo,hun,hui,hua,hou,hen,hei,hao,han,hai,jun,jue,jiu,jin,jie,jia,jun,jue,jiu,jin,jie,jia,kuo,kun,kui,kua,kou,ken,kao,kan,kai,luo,lun,lve,lue,lou,liu,lin,lie,lia,lei,lao,lan,lai,mou,miu,min,mie,men,mei,mao,man,mai,nun,nuo,nve,nou,niu,nin,nie,nen,nei,nao,nan,nai,pou,pin,pie,pen,pei,pao,pan,pai,qun,que,qiu,qin,qie,qia,ruo,run,rui,rou,ren,rao,ran,suo,sun,sui,sou,shu,shi,she,sha,sen,sao,san,sai,tuo,tun,tui,tou,tie,tao,Tan,tai,wen,wei,wan,wai,xun,xue,xiu,xin,xie,xia,yun,yue,you,yin,yao,yan,zuo,zun,zui,zou,zhu,zhi,zhe,zha,zen,zei,zao,zan,zai"
-        P4 = "bing,biao,beng,bang,cuan,cong,chuo,chun,chui,chua,chou,chen,chao,chan,chai,ceng,cang,duan,dong,ding,diao,dian,deng,dang,feng,fang,guan,guai,gong,geng,gang,huan,huai,hong,heng,hang,juan,jing,jiao,jian,juan,jing,jiao,jian,kuan,kuai,kong,keng,kang,luan,long,ling,liao,lian,leng,lang,ming,miao,mian,meng,mang,nuan,nong,ning,niao,nian,neng,nang,ping,piao,pian,peng,pang,quan,qing,qiao,qian,ruan,rong,reng,rang,suan,song,shuo,shun,shui,shua,shou,shen,shei,shao,shan,shai,seng,sang,tuan,tong,ting,tiao,tian,teng,tang,weng,wang,xuan,xing,xiao,xian,yuan,yong,ying,yang,zuan,zong,zhuo,zhun,zhui,zhua,zhou,zhen,zhei,zhao,zhan,zhai,zeng,zang"
-        P5 = "chuan,chuai,chong,cheng,chang,guang,huang,jiong,jiang,jiong,jiang,kuang,liang,niang,qiong,qiang,shuan,shuai,sheng,shang,xiong,xiang,zhuan,zhuai,zhong,zheng,zhang,chuang,shuang,zhuang"
+        SetPinYin()
 
         ' The detail box starts hidden and is centred on the form; its visibility is later driven
         ' by _Vistable.

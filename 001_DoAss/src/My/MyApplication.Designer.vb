@@ -13,7 +13,7 @@ Namespace My
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.DoAss_2015_10_03.Doass
+            Me.MainForm = My.Forms.Login
         End Sub
     End Class
 End Namespace
