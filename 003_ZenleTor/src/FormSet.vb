@@ -24,6 +24,20 @@ Public Class FormSet
 
     Public Delegate Sub DelegateHandler(ByVal b As Image)
 
+    ''' <summary>
+    ''' f 为宿主窗体，IsClo 为关闭时不询问，Tit 为标题，Rs 为可从边缘缩放。
+    ''' </summary>
+    Public Sub New(ByVal f As Form, ByVal IsClo As Boolean, ByVal Tit As String, ByVal Rs As Boolean)
+        NowForm = f
+        Ftit = Tit
+        NowResize = Rs
+        MinSize = f.MinimumSize
+        FormBg = New myForm
+        CtlBtn = New FormCtrl
+        CtlBtn._isClo = IsClo
+        SetBg()
+    End Sub
+
     Public Property _MinSize As Size
         Get
             Return MinSize

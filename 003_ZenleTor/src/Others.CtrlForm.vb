@@ -83,12 +83,12 @@ Public Class FormCtrl
             IsClo = value
         End Set
     End Property
-    Private Sub FormCtrl_Load(sender As Object, e As EventArgs)
+    Private Sub FormCtrl_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.Intask.BalloonTipText = "域名助理"
         Me.Intask.Icon = My.Resources.MyLogo
         DrawBtnNormal()
     End Sub
-    Private Sub FormCtrl_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub FormCtrl_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles Me.MouseLeave
         MouseSta = 0
         DrawBtnNormal()
     End Sub
@@ -126,19 +126,52 @@ Public Class FormCtrl
                 g.DrawImage(mya, tor, fr, GraphicsUnit.Pixel)
         End Select
 
-        ' The hover overlay is drawn only when MouseSta is 1, so ActFrRect and ActToRect must
-        ' already hold that button's areas.
+        ' The hover or pressed overlay is drawn only when MouseSta is 1 or 2, so ActFrRect and
+        ' ActToRect must already hold that button's areas.
         Select Case MouseSta
-            Case 1
+            Case 1, 2
                 g.DrawImage(mya, ActToRect, ActFrRect, GraphicsUnit.Pixel)
         End Select
         Me.BackgroundImage = MyImg
         g.Dispose()
     End Sub
 
-    Private Sub FormCtrl_Resize(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub FormCtrl_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
         DrawBtnNormal()
     End Sub
+    ''' <summary>
+    ''' 按当前类型的按钮布局找出鼠标下的按钮，记下它在图中的区域（第 MouseSta 行）和在控件上的区域。
+    ''' </summary>
+    Private Sub FormCtrl_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Me.MouseMove
+        Dim BtnX() As Integer = {0, 30, 58, 102} '图中 最小化、最大化、关闭 的起止位置
+        Dim Lefts() As Integer
+        Select Case NowCtl
+            Case 0
+                Lefts = New Integer() {0, 30, 58}
+            Case 1
+                Lefts = New Integer() {0, -1, 30}
+            Case Else
+                Lefts = New Integer() {-1, -1, 0}
+        End Select
+        For i As Integer = 2 To 0 Step -1
+            If Lefts(i) >= 0 And e.X >= Lefts(i) Then
+                NowBtn = i
+                Exit For
+            End If
+        Next
+        If e.Button = MouseButtons.Left Then MouseSta = 2 Else MouseSta = 1
+        Dim w As Integer = BtnX(NowBtn + 1) - BtnX(NowBtn)
+        ActFrRect = New Rectangle(BtnX(NowBtn), 21 * MouseSta, w, 21)
+        ActToRect = New Rectangle(Lefts(NowBtn), 0, w, 21)
+        DrawBtnNormal()
+    End Sub
+
+    Private Sub FormCtrl_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Me.MouseUp
+        MouseSta = 1
+        DrawBtnNormal()
+        If e.Button = MouseButtons.Left Then BtnAct()
+    End Sub
+
     ''' <summary>
     ''' NowBtn 0 minimizes, 1 toggles between maximized and normal, and 2 closes or sends the app to
     ''' the tray.

@@ -1,0 +1,22 @@
+Public Class LoginTests
+    <Fact>
+    Public Sub GoodLoginOfAnUnpaidAccountShowsHomeAndWrongPasswordStays()
+        Ui.Reset()
+        Dim home As Form = Ui.LogIn(False)
+        Assert.Equal("demouser", CUSER)
+        Assert.False(SoftBuy)
+        Assert.True(Ui.Said("尚未付费"))
+        Assert.Equal("5500", CpList(Array.IndexOf(CpList, "com") + 1))
+        home.Close()
+
+        Ui.Reset()
+        Dim f As New Login
+        f.Show()
+        f.USERID.MyBoxName.Text = "demouser"
+        f.PASSWORD.MyBoxName.Text = "wrong"
+        Ui.Raise(f.MyBtnList1, "Click")
+        Assert.True(Ui.WaitFor(Function() Ui.Said("用户名或密码错误")))
+        Assert.True(f.Visible)
+        f.Close()
+    End Sub
+End Class
