@@ -11,13 +11,21 @@ if [ -z "$DISPLAY" ]; then
 fi
 (echo > /dev/tcp/127.0.0.1/43) 2>/dev/null || bash stubs/start.sh || exit 1
 export MONO_IOMAP=all
-cd tests/bin/Debug/net48
-mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe DoAss.Tests.dll -noappdomain -xml results.xml
-rc=$?
+cd tests/bin/Debug/net48 && rm -f results-*.xml
+# Each test class runs in a Mono process of its own: the program keeps its state in module
+# variables and default form instances, and Mono's Windows Forms is best kept to one screen set.
+rc=0
+for c in $(grep -l "<Fact>" ../../../*.vb | xargs -n1 basename | sed 's/\.vb$//'); do
+  timeout 600 mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe DoAss.Tests.dll \
+    -noappdomain -class "DoAss.Tests.$c" -xml "results-$c.xml" || rc=1
+  [ -f "results-$c.xml" ] || { echo "$c: the test process died"; rc=1; }
+done
 python3 - <<'PY'
-import xml.etree.ElementTree as ET
-a = ET.parse('results.xml').getroot().find('assembly')
-t, f, s = int(a.get('total')), int(a.get('failed')) + int(a.get('errors', 0)), int(a.get('skipped'))
+import glob, xml.etree.ElementTree as ET
+t = f = s = 0
+for x in glob.glob('results-*.xml'):
+    a = ET.parse(x).getroot().find('assembly')
+    t += int(a.get('total')); f += int(a.get('failed')) + int(a.get('errors', 0)); s += int(a.get('skipped'))
 print('%d passed, %d failed' % (t - f - s, f))
 PY
 exit $rc

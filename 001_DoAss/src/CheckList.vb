@@ -32,6 +32,7 @@ Public Class CheckList
         Do While Me.Controls.Count >= 1
             Me.Controls.RemoveAt(Me.Controls.Count - 1)
         Loop
+        SelVal = GetValue '每个选框开始都是选中的
         Dim LeftInt As Integer = 0
         Dim myLab As New Label
         Me.Controls.Add(myLab)
