@@ -19,4 +19,14 @@ Public Class LoginTests
         Assert.True(f.Visible)
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub RegisterButtonOpensTheRegistrationScreen()
+        Dim f As New Login
+        f.Show()
+        Ui.Raise(f.MyBtnList2, "Click")
+        Assert.True(Ui.WaitFor(Function() Ui.OpenForm("RegUser") IsNot Nothing))
+        Assert.False(f.Visible)
+        Ui.OpenForm("RegUser").Close()
+    End Sub
 End Class

@@ -12,11 +12,13 @@ fi
 (echo > /dev/tcp/127.0.0.1/43) 2>/dev/null || bash stubs/start.sh || exit 1
 export MONO_IOMAP=all
 cd tests/bin/Debug/net48 && rm -f results-*.xml
+# The runner is copied beside the tests, so the program's folders are made under its StartupPath here.
+cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe* ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.runner.*.dll .
 # Each test class runs in a Mono process of its own: the program keeps its state in module
 # variables and default form instances, and Mono's Windows Forms is best kept to one screen set.
 rc=0
 for c in $(grep -l "<Fact>" ../../../*.vb | xargs -n1 basename | sed 's/\.vb$//'); do
-  timeout 600 mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe DoAss.Tests.dll \
+  timeout 600 mono xunit.console.exe DoAss.Tests.dll \
     -noappdomain -class "DoAss.Tests.$c" -xml "results-$c.xml" || rc=1
   [ -f "results-$c.xml" ] || { echo "$c: the test process died"; rc=1; }
 done

@@ -32,6 +32,7 @@ Public Class English
         '----------------下面是未注册域名对话框-------------------
         NoRegDoBox1.Visible = False
         Me.Controls.Add(NoRegDoBox1)
+        AddHandler NoRegDoBox1.MouseDown, AddressOf NoRegDoBox1_MouseDown
         With NoRegDoBox1
             .BringToFront()
             ' These lines center the box in the form, e.g. (600 − 200) / 2 = 200.

@@ -146,6 +146,7 @@ Partial Public Class OverDel
         ' The box is added to the form itself rather than to BodyBox, and brought to front so it
         ' draws over the grid.
         Me.Controls.Add(NoRegDoBox1)
+        AddHandler NoRegDoBox1.MouseDown, AddressOf NoRegDoBox1_MouseDown
         With NoRegDoBox1
             .BringToFront()
             ' Centres the box in the form's outer size, which includes the border and title bar.

@@ -40,6 +40,7 @@ Public Class RuleDo
         With NoRegDoBox1
             .Visible = False
             Me.Controls.Add(NoRegDoBox1)
+            AddHandler NoRegDoBox1.MyEvents, AddressOf NoRegDoBox1_MyEvents
 
             .BringToFront()
             .Top = (Me.Height - .Height) / 2

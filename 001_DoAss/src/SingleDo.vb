@@ -43,6 +43,7 @@ Public Class SingleDo
         '窗体居中
         NoRegDoBox1.Visible = False
         Me.Controls.Add(NoRegDoBox1)
+        AddHandler NoRegDoBox1.MouseDown, AddressOf NoRegDoBox1_MouseDown
         With NoRegDoBox1
             .BringToFront()
             .Top = (Me.Height - .Height) / 2

@@ -36,6 +36,7 @@ Public Class pInput
         ' The box is added to the form itself and centered, so it floats above the body while
         ' hidden until a free domain is chosen.
         Me.Controls.Add(Me.NoRegDoBox1)
+        AddHandler NoRegDoBox1.MouseDown, AddressOf NoRegDoBox1_MouseDown
         With Me.NoRegDoBox1
             .BringToFront()
             .Top = (Me.Height - .Height) / 2

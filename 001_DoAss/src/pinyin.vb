@@ -74,6 +74,7 @@ Public Class pinyin
         With NoRegDoBox1
             .Visible = False
             Me.Controls.Add(NoRegDoBox1)
+            AddHandler NoRegDoBox1.MouseDown, AddressOf NoRegDoBox1_MouseDown
             .BringToFront()
             .Top = (Me.Height - .Height) / 2
             .Left = (Me.Width - .Width) / 2
