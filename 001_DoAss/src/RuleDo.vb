@@ -153,9 +153,9 @@ Public Class RuleDo
     Private Sub dataGridView1_CellValueNeeded(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellValueEventArgs) Handles DataGridView2.CellValueNeeded
         Try
             Dim DoStr As String
-            ' Rows before RowCount - 1 are filled from ReList. Row and list indexes match because
-            ' GridViewCmd2 adds exactly one Customer per row.
-            If e.RowIndex = DataGridView2.RowCount - 1 Then
+            ' Every row is filled from ReList. Row and list indexes match because GridViewCmd2 adds
+            ' exactly one Customer per row.
+            If e.RowIndex < 0 Then
                 Exit Sub ' 防止BeginEdit事件将e.RowIndex变为-1
             End If
             Dim customerTmp As Customer = Nothing

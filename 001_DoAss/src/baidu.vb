@@ -134,7 +134,7 @@ Public Class baidu
     End Sub
     Private Sub dataGridView1_CellValueNeeded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValueEventArgs) Handles DataGridView2.CellValueNeeded
         Try
-            If e.RowIndex = DataGridView2.RowCount - 1 Then
+            If e.RowIndex < 0 Then
                 Return
             End If
             Dim rowCustomer As Customer = Nothing

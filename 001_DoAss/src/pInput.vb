@@ -104,7 +104,7 @@ Public Class pInput
         ' Line breaks become commas so a file with one name per line reads as one comma list.
         GetDoStr = Replace(GetDoStr, vbCr, ",")
         GetDoStr = Replace(GetDoStr, vbLf, ",")
-        GetDoStr = ThisReplaceStr(GetDoStr)
+        GetDoStr = ThisReplaceStr(GetDoStr) & ","
         Do While InStr(GetDoStr, ".") <> 0
             Application.DoEvents()
             Dim intnow As Integer
@@ -112,12 +112,10 @@ Public Class pInput
             intnow = InStr(GetDoStr, ".")
             intnext = InStr(intnow, GetDoStr, ",")
             On Error Resume Next
-            ' The slice runs from a dot to the next comma, e.g. "abc.com,def" gives ".com"; under
-            ' 5 chars it is removed everywhere, leaving "abc,def".
+            ' The slice runs from a dot to the next comma, e.g. "abc.com,def" gives ".com"; it is
+            ' removed everywhere, leaving "abc,def".
             Dim newurl As String = Mid(GetDoStr, intnow, intnext - intnow)
-            If Len(newurl) < 5 Then
-                GetDoStr = Replace(GetDoStr, newurl, "")
-            End If
+            GetDoStr = Replace(GetDoStr, newurl, "")
             ' Each pass waits a second, so the import takes at least one second per removal.
             System.Threading.Thread.Sleep(1000)
         Loop
