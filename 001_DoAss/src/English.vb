@@ -189,7 +189,7 @@ Public Class English
     Public Function ReplacePstr(ByVal Px)
         Dim getstr
         getstr = Px
-        getstr = Replace(getstr, "E1", E2)
+        getstr = Replace(getstr, "E1", E1)
         getstr = Replace(getstr, "E2", E2)
         getstr = Replace(getstr, "E3", E3)
         getstr = Replace(getstr, "E4", E4)
@@ -296,7 +296,7 @@ Public Class English
             End If
         Next
         ' The file goes into a subfolder of the startup path, named by TIMEFILE.
-        Dim TxtName As String = Application.StartupPath & "\拼音域名查询结果\" & TIMEFILE()
+        Dim TxtName As String = Application.StartupPath & "\英语域名查询结果\" & TIMEFILE()
         RemDolist(TxtName, AllContent)
         MsgBox("文件保存成功，路径为：" & TxtName)
     End Sub
