@@ -47,6 +47,11 @@ Public Module Ui
         Return True
     End Function
 
+    ''' <summary>Keeps pumping for a while, so late results of the program's worker threads land.</summary>
+    Public Sub Drain(ByVal seconds As Integer)
+        WaitFor(Function() False, seconds)
+    End Sub
+
     Public Function Said(ByVal part As String) As Boolean
         SyncLock Shown
             Return Shown.Exists(Function(s) s.Contains(part))

@@ -18,7 +18,7 @@ cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe* ~
 # variables and default form instances, and Mono's Windows Forms is best kept to one screen set.
 rc=0
 for c in $(grep -l "<Fact>" ../../../*.vb | xargs -n1 basename | sed 's/\.vb$//'); do
-  timeout 600 mono xunit.console.exe DoAss.Tests.dll \
+  timeout 300 mono xunit.console.exe DoAss.Tests.dll \
     -noappdomain -class "DoAss.Tests.$c" -xml "results-$c.xml" || rc=1
   [ -f "results-$c.xml" ] || { echo "$c: the test process died"; rc=1; }
 done

@@ -71,7 +71,7 @@ Public Class InputTxt
     ''' </summary>
     Private Sub TheBz_myEvents(ByVal re As String)
         If re <> "RunOver" Then
-            SaveCsv("网页跟踪查询", nowFile, DoNums, 5000, re)
+            SaveCsv("词条域名查询结果", nowFile, DoNums, 5000, re)
             ' This handler runs on the worker thread that raises myEvents, so the grid update is
             ' marshalled to the UI thread with Invoke. SaveCsv is called first, on the worker
             ' thread, with DoNums before GridViewCmd2 increments it.

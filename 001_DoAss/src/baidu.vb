@@ -34,7 +34,7 @@ Public Class baidu
             thrd.Start()
         End If
     End Sub
-    Private ShowNo As Boolean = False
+    Private ShowNo As Boolean = True
     Private NoRegDoBox1 As New NoRegDoBox
     Private NowString As String = ""
     Private UrlList As New ArrayList
@@ -46,7 +46,7 @@ Public Class baidu
         ' "RunOver" marks the end of one page's matches; every other string is one result row.
         If Not re = "RunOver" Then            '处理线程结果
             '处理流程
-            SaveCsv("网页跟踪查询", nowFile, DoNums, 5000, re)
+            SaveCsv("词条域名查询结果", nowFile, DoNums, 5000, re)
             ' The event comes from a worker thread, so the grid is only touched through Invoke on
             ' the UI thread.
             Invoke(New DelegateHandler(AddressOf GridViewCmd2), New Object() {re})
@@ -236,6 +236,7 @@ Public Class baidu
         ' nowFile is set only here, so pages reached by the automatic crawl are saved into the
         ' same file.
         nowFile = NowToStr()
+        UrlList.Add(GetStr)
         AppRun(GetStr, "UTF-8")
     End Sub
     Public Sub AppRun(ByVal url As String, ByVal typ As String)
