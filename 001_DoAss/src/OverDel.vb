@@ -171,8 +171,8 @@ Partial Public Class OverDel
         Me.DataGridView2.Rows.Clear()
         DoNums = 0
         ' The date picker stores 1 to 12, and SumDay counts days back from today. So selection 1
-        ' fetches today's list and selection 3 fetches the list from two days ago.
-        NowBtnId = SetDoDat - 1
+        ' fetches yesterday's list, the day Label1 shows.
+        NowBtnId = SetDoDat
 
         NowMyDo = ""
         Loading1.Visible = True
