@@ -39,6 +39,10 @@ Module Dropping
         Return String.Join(vbCrLf, Days(day).ToArray()) & vbCrLf
     End Function
 
+    Sub Drop(ByVal name As String)
+        If Names.ContainsKey(name) Then Names(name) = Nothing
+    End Sub
+
     Function Lookup(ByVal name As String) As String()
         Dim r() As String = Nothing
         Names.TryGetValue(name, r)

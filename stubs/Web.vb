@@ -79,6 +79,7 @@ Module Web
             Case "/stub/drop"
                 SyncLock Lock
                     Registry.Remove(q("domain").ToLower())
+                    Dropping.Drop(q("domain").ToLower())
                 End SyncLock
                 Return "ok"
         End Select

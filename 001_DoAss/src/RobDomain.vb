@@ -179,6 +179,7 @@ Public Class RobDomain
         End If
     End Sub
     Private Sub DoRegFn(ByVal Tdomain As String)
+        DoPassWord = TextBox2.Text
         Dim registUrl As String = "http://domainsvc.example/softcilent/domain_reg.asp?action=softdoreg&userid=" & CUSER & "&password=" & MD5X(CPASS, 32) & "&domain=" & Tdomain & "&years=1&dopwd=" & DoPassWord
         Dim ghtm As New GetHtml
         Dim DoRe As String = ghtm.GetHTML(registUrl, "GB2312")
@@ -242,6 +243,7 @@ Public Class RobDomain
         For i = 0 To tNum - 1
             Dim sRun As New RobClass(RobP)
             AddHandler sRun.MyEvent, AddressOf sRun_MyEvent
+            AddHandler sRun.MyEvent, AddressOf TheStatusTh_MyEvent
             RobTh(i) = New Threading.Thread(AddressOf sRun.nRun)
             RobTh(i).Start()
         Next
@@ -287,6 +289,8 @@ Public Class RobDomain
                 MsgBox("你需要为此次抢注支付" & needPay & "元，你的当前账户余额：" & UMoney & "元" & vbNewLine & "你需要充值：" & needPay - UMoney & "元。", , "用户余额不足")
                 Exit Sub
             Else
+                RunDoList = SelDo
+                RobP = SelDo
                 RobRun()
             End If
         Catch ex As Exception
@@ -346,8 +350,7 @@ Public Class RobDomain
             Dim sghrh As String
             sghrh = ggg.GetHTML(sgy, "GB2312")
             DataGridView2.Rows.Clear()
-            ThDo = New Threading.Thread(AddressOf GetDoList)
-            ThDo.Start()
+            GetDoList()
         End If
         TextBox1.Text = ""
     End Sub

@@ -113,7 +113,7 @@ Public Class SingleDomain
             Dim Statue As String = LCase(myDoCmd.GetStatus(NowDomain))
             Dim reStr As String = "no"
             Dim crStr As String = "未知", upStr As String = "未知", exStr As String = "未知", delStr As String = "未知", recStr As String = "立即执行"
-            If isReg = "no" Then
+            If InStr(isReg, "未被注册") > 0 Then
                 reStr = "未被注册"
                 exStr = "未知"
             Else
@@ -124,14 +124,14 @@ Public Class SingleDomain
                 tFields = Split(isReg, "|")
                 If UBound(tFields) >= 2 Then
                     crStr = tFields(1)
-                    If crStr = "CRERR" = False Then
+                    If crStr <> "-" Then
                         Dim nowTime As Date = CDate(crStr)
                         crStr = Format$(CDate(nowTime), "yyyy年MM月dd日").ToString
                     Else
                         crStr = "获取失败"
                     End If
                     upStr = tFields(2)
-                    If upStr = "UPERR" = False Then
+                    If upStr <> "-" Then
                         Dim nowTime As Date = CDate(upStr)
                         upStr = Format$(CDate(nowTime), "yyyy年MM月dd日").ToString
                         ' Release time is the update date plus 7 days at 02:00. For example, an
@@ -142,7 +142,7 @@ Public Class SingleDomain
                         upStr = "获取失败"
                     End If
                     exStr = tFields(3)
-                    If exStr = "EXERR" = False Then
+                    If exStr <> "-" Then
                         Dim nowTime As Date = CDate(exStr)
                         exStr = Format$(CDate(nowTime), "yyyy年MM月dd日").ToString
                     Else
