@@ -4,6 +4,7 @@ Imports System.Reflection
 
 Public Module Ui
     Public Shown As New List(Of String)
+    Public Answer As DialogResult = DialogResult.OK
     Private Watch As Threading.Thread
 
     ''' <summary>Starts the message-box watcher once and forgets the boxes seen so far.</summary>
@@ -28,7 +29,7 @@ Public Module Ui
                         SyncLock Shown
                             Shown.Add(text)
                         End SyncLock
-                        f.BeginInvoke(New MethodInvoker(Sub() f.DialogResult = DialogResult.OK))
+                        f.BeginInvoke(New MethodInvoker(Sub() f.DialogResult = Answer))
                     End If
                 Next
             Catch ex As Exception

@@ -55,9 +55,7 @@ Public Class Form1
     Private Sub UpdataStar()
         DiskPath = Application.StartupPath & "\" & Replace(FileName, "/", "\")
         If Not IsUnderStartupPath(DiskPath) Then
-            If RunNums < FileNums Then
-                myWebclient_DownloadFileCompleted(myWebclient, New System.ComponentModel.AsyncCompletedEventArgs(Nothing, False, Nothing))
-            End If
+            myWebclient_DownloadFileCompleted(myWebclient, New System.ComponentModel.AsyncCompletedEventArgs(Nothing, False, Nothing))
             Return
         End If
         If InStr(FileName, "/") > 0 Then
@@ -80,9 +78,10 @@ Public Class Form1
     End Sub
     Private Sub myWebclient_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles myWebclient.DownloadFileCompleted
         RunNums += 1
-        FileName = SBarr(RunNums)
-        Call UpdataStar()
-        If RunNums = FileNums Then
+        If RunNums <= FileNums Then
+            FileName = SBarr(RunNums)
+            Call UpdataStar()
+        Else
             Dim mainPath As String = Application.StartupPath & "\" & Replace(MainFileName, "/", "\")
             If IsUnderStartupPath(mainPath) Then
                 Process.Start(mainPath)
