@@ -26,6 +26,22 @@ Public Class ControlTests
     End Sub
 
     <Fact>
+    Public Sub WordsAreCutOnAnyPunctuationAndPaidResultsAreSavedInFilesOf5000()
+        Assert.Equal("the,google,market,go,中文", ReplaceLR(ReplaceAb("the google, market: go!中文"), ","))
+        Assert.Equal("a|b", ReplaceC("|a|b|a||", "|"))
+        Dim name As String = "t" & Now.Ticks
+        Dim dir As String = IO.Path.Combine(Application.StartupPath, "词条域名查询结果")
+        SoftBuy = False
+        SaveCsv("词条域名查询结果", name, 1, 5000, "w|w.com|未被注册")
+        Assert.Empty(IO.Directory.GetFiles(Application.StartupPath, name & "*", IO.SearchOption.AllDirectories))
+        SoftBuy = True
+        SaveCsv("词条域名查询结果", name, 4999, 5000, "w|w.com|未被注册")
+        SaveCsv("词条域名查询结果", name, 5000, 5000, "v|v.com|已经注册")
+        Assert.Contains("w,w.com,未被注册", IO.File.ReadAllText(IO.Path.Combine(dir, name & "-0.csv")))
+        Assert.Contains("v,v.com,已经注册", IO.File.ReadAllText(IO.Path.Combine(dir, name & "-1.csv")))
+    End Sub
+
+    <Fact>
     Public Sub NoRegDoBoxRegistersAFreeNameOnlyWithBalance()
         CUSER = "test2" : CPASS = "abc123"
         Ui.Stub("balance?userid=test2&fen=0")

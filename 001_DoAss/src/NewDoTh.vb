@@ -90,12 +90,7 @@ Public Class NewDoTh
             noRegNum = noRegNum + 1
             ' Int(noRegNum / 5000) picks the file index. noRegNum is raised before use, so file
             ' "-0" gets counts 2 to 4999 and the 5000th count starts "-1".
-            Dim strFileName As String = nowPath + "\" + nowFile + "-" & Int(noRegNum / 5000) & ".csv"
-            ' Turns the "|" fields into CSV columns.
-            Dim strList As String = Replace(re, "|", ",")
-            Dim nSaveThread As New SaveText(Qtype, nowFile + "-" & Int(noRegNum / 5000) & ".csv", strList)
-            Dim nThread As New Threading.Thread(AddressOf nSaveThread.SaveApp)
-            nThread.Start()
+            SaveCsv(Qtype, nowFile, noRegNum, 5000, re)
             ThNums = ThNums - 1
         End If
 
