@@ -9,6 +9,10 @@ Public Class TopMenu
     Dim MyLabelT As String = ""
     Public Event MyEvents(ByVal re As Integer)
 
+    Sub New()
+        Me.BackColor = Color.FromArgb(116, 154, 191) '与 BgDraw 的标题栏同色
+    End Sub
+
     Public Property _BtnId As Integer
         Get
             Return BtnId
