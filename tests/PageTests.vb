@@ -19,7 +19,7 @@ Public Class PageTests
         Assert.True(Ui.WaitFor(Function() f.DataGridView2.Rows.Count = 4, 60))
         Assert.Equal({"google.com", "google.net", "gregos.com", "gregos.net"}, Names(f.DataGridView2).OrderBy(Function(s) s))
         Assert.True(Ui.WaitFor(Function() Ui.Said("当前任务已经完成")))
-        Dim csv As String = IO.Directory.GetFiles(IO.Path.Combine(Application.StartupPath, "词条域名查询结果")).OrderBy(Function(s) s).Last()
+        Dim csv As String = IO.Directory.GetFiles(IO.Path.Combine(Application.StartupPath, "词条域名查询结果")).Where(Function(p) IO.File.ReadAllText(p).Contains("gregos")).OrderBy(Function(s) s).Last()
         Assert.Contains("google,google.com,已经注册", IO.File.ReadAllText(csv))
 
         Ui.Raise(f.SingelCheck1.Controls.OfType(Of DoAss.CheckBox)().Single(), "Click")
