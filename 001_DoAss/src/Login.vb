@@ -160,25 +160,6 @@ Public Class Login
 
     End Sub
 
-    Private Function blnDirExist(ByVal strPath As String) As Boolean
-        Dim arrStrDirs() As String
-        Dim i As Integer
-        arrStrDirs = strPath.Split("\")
-        strPath = String.Empty
-        For i = 0 To arrStrDirs.Length - 2
-            strPath = strPath + arrStrDirs(i) + "\"
-        Next
-        blnDirExist = Directory.Exists(strPath)
-    End Function
-
-    Private Sub BulidFord(ByVal strPath As String)
-        If blnDirExist(strPath) Then Directory.CreateDirectory(strPath)
-    End Sub
-
-    Private Function blnFileExist(ByVal strFile As String) As Boolean
-        Return File.Exists(strFile)
-    End Function
-
     Private Sub MyCheckBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyCheckBox1.Click
 
     End Sub

@@ -461,11 +461,22 @@ Module Module1
     Function URLEncoding(ByVal str As String) As String
         Return Uri.EscapeDataString(str)
     End Function
+    Function blnDirExist(ByVal strPath As String) As Boolean
+        Dim arrStrDirs() As String
+        Dim i As Integer
+        arrStrDirs = strPath.Split("\")
+        strPath = String.Empty
+        For i = 0 To arrStrDirs.Length - 2
+            strPath = strPath + arrStrDirs(i) + "\"
+        Next
+        blnDirExist = Directory.Exists(strPath)
+    End Function
+
+    Sub BulidFord(ByVal strPath As String)
+        If blnDirExist(strPath) Then Directory.CreateDirectory(strPath)
+    End Sub
+
     Function blnFileExist(ByVal strFile As String) As Boolean
         Return File.Exists(strFile)
     End Function
-    Sub BulidFord(ByVal strPath As String)
-        '上级目录存在时建立目录
-        If Directory.Exists(Path.GetDirectoryName(strPath)) Then Directory.CreateDirectory(strPath)
-    End Sub
 End Module

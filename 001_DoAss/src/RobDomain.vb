@@ -289,7 +289,6 @@ Public Class RobDomain
                 MsgBox("你需要为此次抢注支付" & needPay & "元，你的当前账户余额：" & UMoney & "元" & vbNewLine & "你需要充值：" & needPay - UMoney & "元。", , "用户余额不足")
                 Exit Sub
             Else
-                RunDoList = SelDo
                 RobP = SelDo
                 RobRun()
             End If
