@@ -26,7 +26,7 @@ Module Web
                 If t Is Nothing Then c.Response.StatusCode = 404 : t = ""
                 body = Encoding.ASCII.GetBytes(t)
             ElseIf p.StartsWith("/softdown/") Then
-                body = Update(host, p.Substring(10))
+                body = Update(host, c.Request.Url.AbsolutePath.Substring(10))
                 If body Is Nothing Then c.Response.StatusCode = 404 : body = New Byte() {}
             Else
                 body = Gb.GetBytes(Page(host, p, q))
@@ -40,11 +40,15 @@ Module Web
         c.Response.Close()
     End Sub
 
+    ''' <summary>The update list, or a file it names: from data/files, or the current build of DoAss that start.sh puts in files/ beside this program.</summary>
     Function Update(ByVal host As String, ByVal file As String) As Byte()
         If file = "update.html" And host = "www.domainhelper.example" Then Return Gb.GetBytes(DoAssVersion)
-        Dim full As String = Path.GetFullPath(Path.Combine(DataDir, If(file = "update.html", "update.html", Path.Combine("files", file))))
-        If Not full.StartsWith(Path.GetFullPath(DataDir)) Or Not IO.File.Exists(full) Then Return Nothing
-        Return IO.File.ReadAllBytes(full)
+        If file = "update.html" Then Return IO.File.ReadAllBytes(Path.Combine(DataDir, "update.html"))
+        For Each dir As String In New String() {Path.Combine(DataDir, "files"), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "files")}
+            Dim full As String = Path.GetFullPath(Path.Combine(dir, file))
+            If full.StartsWith(Path.GetFullPath(dir)) And IO.File.Exists(full) Then Return IO.File.ReadAllBytes(full)
+        Next
+        Return Nothing
     End Function
 
     Function Page(ByVal host As String, ByVal p As String, ByVal q As Specialized.NameValueCollection) As String

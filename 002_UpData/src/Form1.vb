@@ -84,7 +84,7 @@ Public Class Form1
         Else
             Dim mainPath As String = Application.StartupPath & "\" & Replace(MainFileName, "/", "\")
             If IsUnderStartupPath(mainPath) Then
-                Process.Start(mainPath)
+                Process.Start(Path.GetFullPath(mainPath))
             End If
             Me.Close()
         End If
@@ -92,7 +92,7 @@ Public Class Form1
 
     Private Function IsUnderStartupPath(ByVal target As String) As Boolean
         Try
-            Dim basePath As String = Path.GetFullPath(Application.StartupPath).TrimEnd("\"c) & "\"
+            Dim basePath As String = Path.GetFullPath(Application.StartupPath).TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar
             Dim fullPath As String = Path.GetFullPath(target)
             Return fullPath.StartsWith(basePath, StringComparison.OrdinalIgnoreCase)
         Catch ex As Exception
