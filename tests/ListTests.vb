@@ -12,6 +12,9 @@ Public Class ListTests
         Dim names = Enumerable.Range(0, 10).Select(Function(i) f.DataGridView2.Rows(i).Cells(1).Value).ToList()
         Assert.Equal(Enumerable.Range(0, 10).Select(Function(i) "snap" & i & ".com"), names)
         Assert.Equal("未被注册", f.DataGridView2.Rows(9).Cells(3).Value)
+        f.DataGridView2.CurrentCell = f.DataGridView2.Rows(0).Cells(0)
+        Ui.Invoke(f.DataGridView2, "OnCellClick", New DataGridViewCellEventArgs(3, 9))
+        Assert.Equal("snap9.com", f.Controls.OfType(Of NoRegDoBox)().Single()._ThisDomain)
         f.Close()
     End Sub
 

@@ -48,6 +48,10 @@ Public Class PageTests
         Assert.DoesNotContain("baidu.com", Names(f.DataGridView2))
         Assert.True(Ui.WaitFor(Function() f.TextBox1.Text = "http://top.baidu.com/page1.html", 60))
         Assert.True(Ui.WaitFor(Function() Names(f.DataGridView2).Contains("music.cn"), 60))
+        Dim free As Integer = Enumerable.Range(1, f.DataGridView2.RowCount - 1).First(Function(i) f.DataGridView2.Rows(i).Cells(3).Value = "未被注册")
+        f.DataGridView2.CurrentCell = f.DataGridView2.Rows(0).Cells(0)
+        Ui.Invoke(f.DataGridView2, "OnCellClick", New DataGridViewCellEventArgs(3, free))
+        Assert.Equal(f.DataGridView2.Rows(free).Cells(1).Value, f.Controls.OfType(Of NoRegDoBox)().Single()._ThisDomain)
         Assert.True(Ui.WaitFor(Function() f.TextBox1.Text.EndsWith("page3.html") And Ui.Shown.Where(Function(s) s.Contains("当前任务已经完成")).Count() = 3, 90))
         Ui.Drain(15)
     End Sub

@@ -29,7 +29,7 @@ Public Class RobDomainTests
         Assert.Equal({"2003年05月12日", "2027年05月12日", "2015年05月17日 凌晨：02:00:00", "ok"}, {molu.Cells(2).Value, molu.Cells(3).Value, molu.Cells(4).Value, molu.Cells(5).Value})
         Assert.Equal("pendingdelete", Row(f, snap).Cells(5).Value)
 
-        f.DataGridView2.CurrentCell = molu.Cells(8)
+        f.DataGridView2.CurrentCell = Row(f, snap).Cells(0)
         Ui.Invoke(f.DataGridView2, "OnCellContentClick", New DataGridViewCellEventArgs(8, molu.Index))
         Assert.True(Ui.WaitFor(Function() f.DataGridView2.Rows.Count = 1 AndAlso Row(f, snap) IsNot Nothing))
 

@@ -11,7 +11,6 @@ Public Class SingleDoTests
         f.Show()
         Dim suffixes As Integer = Split(AllWhois(), ",").Length
         Dim folder As String = IO.Path.Combine(Application.StartupPath, "单条域名查询结果")
-        Dim before As Integer = IO.Directory.GetFiles(folder).Length
 
         f.TextBox1.Text = "google"
         f.Button1.PerformClick()
@@ -23,14 +22,14 @@ Public Class SingleDoTests
         Dim net As DataGridViewRow = Rows(f).Single(Function(r) r.Cells(1).Value = "google.net")
         Assert.Equal("未被注册", net.Cells(3).Value)
         Assert.Equal("快速注册", net.Cells(7).Value)
-        f.DataGridView2.CurrentCell = net.Cells(7)
+        f.DataGridView2.CurrentCell = com.Cells(0)
         Ui.Invoke(f.DataGridView2, "OnCellContentClick", New DataGridViewCellEventArgs(7, net.Index))
         Dim box As NoRegDoBox = f.Controls.OfType(Of NoRegDoBox)().Single()
         Assert.True(box.Visible)
         Assert.Equal("google.net", box._ThisDomain)
         Ui.Raise(box, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, box.Width - 10, 10, 0))
         Assert.False(box.Visible)
-        Dim csv As String = IO.Directory.GetFiles(folder).Except(IO.Directory.GetFiles(folder).Take(before)).Last()
+        Dim csv As String = IO.Directory.GetFiles(folder).Max()
         Assert.True(Ui.WaitFor(Function() IO.File.ReadAllLines(csv).Count(Function(l) l.StartsWith("google.")) = suffixes))
         Assert.Contains("google.com,已经注册,1997年09月15日,2019年09月09日,2028年09月14日", IO.File.ReadAllText(csv))
         Assert.DoesNotContain("GetStrErr", IO.File.ReadAllText(csv))

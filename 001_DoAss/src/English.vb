@@ -254,11 +254,11 @@ Public Class English
     Private Sub DataGridView2_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellContentClick
         On Error Resume Next
         '获得第一列文本，弹出对话框，用户写入内容
-        Dim SelCell As String = DataGridView2.SelectedCells(0).Value.ToString
+        Dim SelCell As String = DataGridView2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString
         ' Only clicking a result cell that reads "未被注册" opens the box for that row's domain.
         If SelCell = "未被注册" Then
             Dim ThisDo As String         '全域名
-            Dim RowIndex As Double = DataGridView2.SelectedCells(0).RowIndex   '行号
+            Dim RowIndex As Double = e.RowIndex   '行号
             ThisDo = DataGridView2.Rows(RowIndex).Cells(1).Value.ToString
             NoRegDoBox1._ThisDomain = ThisDo
             NoRegDoBox1._Vistable = True

@@ -135,13 +135,13 @@ Public Class InputTxt
 
     Private Sub DataGridView2_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellClick
         On Error Resume Next
-        Dim my As String = DataGridView2.SelectedCells(0).Value.ToString
-        Dim myIndex As Integer = DataGridView2.SelectedCells(0).RowIndex
+        Dim my As String = DataGridView2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString
+        Dim myIndex As Integer = e.RowIndex
         Dim Re As String = DataGridView2.Rows(myIndex).Cells(3).Value.ToString
         ' The registration panel opens only for rows whose result reads unregistered.
         If Re = "未被注册" Then
             Dim ThisDomain As String
-            Dim i As Double = DataGridView2.SelectedCells(0).RowIndex
+            Dim i As Double = e.RowIndex
             ThisDomain = DataGridView2.Rows(i).Cells(1).Value.ToString
             NoRegDoBox1._ThisDomain = ThisDomain
             NoRegDoBox1._Vistable = True

@@ -57,8 +57,8 @@ Module Module1
         ' Forms are compared by Name, not by instance. Two different forms with the same Name are
         ' treated as the same, and -1 is returned.
         If Form1.Name.ToString <> Form2.Name.ToString Then
-            Form2.Show()
             Form2.StartPosition = FormStartPosition.CenterScreen
+            Form2.Show()
             Form1.Hide()
             Return Fid
         Else

@@ -61,7 +61,7 @@ Public Class NewDoTh
         Dim id As Integer = 0
         AllNums = IsAllNum()
 
-        Do Until id > AllNums
+        Do Until id >= AllNums
 
             Dim myDomain As New domain(GetDomain(id))
             AddHandler myDomain.MyEvents, AddressOf myDomain_MyEvents

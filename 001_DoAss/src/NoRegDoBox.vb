@@ -1,6 +1,6 @@
 ''' <summary>
 ''' 未注册域名对话框：显示一个未注册域名，点击注册后向服务器提交注册，
-''' 以 Module1.ErrInfo 显示返回结果并引发 MyEvents。右上角 32x32 为关闭区，由宿主窗体处理。
+''' 以 Module1.ErrInfo 显示返回结果并引发 MyEvents。右上角 32x32 为关闭区，其余处按下由宿主窗体处理（拖动）。
 ''' </summary>
 Public Class NoRegDoBox
     Inherits System.Windows.Forms.UserControl
@@ -47,6 +47,10 @@ Public Class NoRegDoBox
     End Property
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
         e.Graphics.DrawString("×", Me.Font, Brushes.Gray, Me.Width - 22, 6)
+    End Sub
+    Protected Overrides Sub OnMouseDown(ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.X >= Me.Width - 32 And e.Y <= 32 Then Me.Visible = False
+        MyBase.OnMouseDown(e)
     End Sub
 
     Private Sub RegBtn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RegBtn.Click

@@ -160,6 +160,7 @@ Partial Class OverDel
         '
         'Button1
         '
+        Me.Button1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Button1.Location = New System.Drawing.Point(609, 13)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(83, 35)

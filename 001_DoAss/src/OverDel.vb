@@ -319,20 +319,18 @@ Partial Public Class OverDel
         Dim DoBool As String
         Dim NowCo, NowRo As Integer
         Dim ThisDo As String
-        ' The clicked cell is read from SelectedCells(0), not from e. This relies on the click
-        ' having selected that cell first.
-        NowCo = Me.DataGridView2.SelectedCells(0).ColumnIndex
-        NowRo = Me.DataGridView2.SelectedCells(0).RowIndex
+        NowCo = e.ColumnIndex
+        NowRo = e.RowIndex
         ThisDo = Me.DataGridView2.Rows(NowRo).Cells(1).Value.ToString
 
-        DoBool = Me.DataGridView2.SelectedCells(0).Value.ToString
+        DoBool = Me.DataGridView2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString
 
         ' A click on either the status cell or the action cell opens the registration box for that
         ' row's domain.
         If DoBool = "未被注册" Or DoBool = "快速注册" Then
             Dim SelRo As Double
             Dim ThisDomain As String
-            SelRo = Me.DataGridView2.SelectedCells(0).RowIndex
+            SelRo = e.RowIndex
             ThisDomain = Me.DataGridView2.Rows(SelRo).Cells(1).Value.ToString
             NoRegDoBox1._ThisDomain = ThisDomain
             NoRegDoBox1._Vistable = True

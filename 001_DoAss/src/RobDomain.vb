@@ -136,11 +136,11 @@ Public Class RobDomain
     Private Sub DataGridView2_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellContentClick
         On Error Resume Next
         Dim GetDoName As String
-        Dim cellTotal As Integer = DataGridView2.SelectedCells(0).ColumnIndex
+        Dim cellTotal As Integer = e.ColumnIndex
 
-        Dim rowTotal As Integer = DataGridView2.SelectedCells(0).RowIndex
+        Dim rowTotal As Integer = e.RowIndex
         Dim rowDomain As String = DataGridView2.Rows(rowTotal).Cells(1).Value.ToString
-        GetDoName = DataGridView2.SelectedCells(0).Value.ToString
+        GetDoName = DataGridView2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString
         Select Case cellTotal
             Case 8
                 If MsgBox("是否确认删除该域名", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then

@@ -117,13 +117,13 @@ Public Class RuleDo
 
     Private Sub DataGridView2_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellClick
         On Error Resume Next
-        Dim SelDmain As String = DataGridView2.SelectedCells(0).Value.ToString
-        Dim Rowin As Integer = DataGridView2.SelectedCells(0).RowIndex
+        Dim SelDmain As String = DataGridView2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString
+        Dim Rowin As Integer = e.RowIndex
         Dim Switchs As String = DataGridView2.Rows(Rowin).Cells(3).Value.ToString
         ' Column 3 holds the status and column 1 the domain name. Only free names open
         ' NoRegDoBox1.
         If Switchs = "未被注册" Then
-            Dim Di As Double = DataGridView2.SelectedCells(0).RowIndex
+            Dim Di As Double = e.RowIndex
             Dim ThsDomain As String = DataGridView2.Rows(Di).Cells(1).Value.ToString
             NoRegDoBox1._ThisDomain = ThsDomain
             NoRegDoBox1._Vistable = True

@@ -143,14 +143,14 @@ Public Class SingleDo
         On Error Resume Next
         Dim Dnstr As String
         Dim RowDomain As String
-        Dim xrow As Integer = DataGridView2.SelectedCells(0).ColumnIndex
-        Dim xRowred As Integer = DataGridView2.SelectedCells(0).RowIndex
+        Dim xrow As Integer = e.ColumnIndex
+        Dim xRowred As Integer = e.RowIndex
         RowDomain = DataGridView2.Rows(xRowred).Cells(1).Value.ToString '当前被选中行的域名，选择单元格的行号对应域名的列表
-        Dnstr = DataGridView2.SelectedCells(0).Value.ToString
+        Dnstr = DataGridView2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString
         If Dnstr = "未被注册" Or Dnstr = "快速注册" Then
             Dim newDo2 As String = ""
             Dim newDo As Double 'DataGridView2单元格的行号
-            newDo = DataGridView2.SelectedCells(0).RowIndex
+            newDo = e.RowIndex
             newDo2 = DataGridView2.Rows(newDo).Cells(1).Value.ToString
             NoRegDoBox1._ThisDomain = newDo2
             NoRegDoBox1._Vistable = True

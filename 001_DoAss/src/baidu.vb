@@ -115,8 +115,8 @@ Public Class baidu
     Private Sub DataGridView2_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellClick
         On Error Resume Next
         Dim vc1 As String
-        vc1 = DataGridView2.SelectedCells.Item(0).Value.ToString
-        Dim rowId As Integer = DataGridView2.SelectedCells.Item(0).RowIndex
+        vc1 = DataGridView2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString
+        Dim rowId As Integer = e.RowIndex
         ' Column 3 holds the query result; only unregistered domains open NoRegDoBox1.
         Dim Isde As String = DataGridView2.Rows(rowId).Cells(3).Value.ToString
         If Isde = "未被注册" Then
@@ -126,7 +126,7 @@ Public Class baidu
 
         End If
         Dim SelDo As String
-        Dim SelIndex As Double = DataGridView2.SelectedCells.Item(0).RowIndex
+        Dim SelIndex As Double = e.RowIndex
         SelDo = DataGridView2.Rows(SelIndex).Cells(1).Value.ToString
         NoRegDoBox1._ThisDomain = SelDo
         NoRegDoBox1._Vistable = True

@@ -62,7 +62,7 @@ Partial Class pInput
         Me.BodyBox.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.BodyBox.AutoSize = True
+        Me.BodyBox.AutoSize = False
         Me.BodyBox.BackColor = System.Drawing.Color.Silver
         Me.BodyBox.Controls.Add(Me.MoreDos1)
         Me.BodyBox.Controls.Add(Me.RunBox)

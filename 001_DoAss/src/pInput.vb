@@ -223,13 +223,13 @@ Public Class pInput
 
     Private Sub DataGridView2_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellClick
         On Error Resume Next
-        Dim str1 As String = Me.DataGridView2.SelectedCells(0).Value.ToString
-        Dim row1 As Integer = Me.DataGridView2.SelectedCells(0).RowIndex
+        Dim str1 As String = Me.DataGridView2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString
+        Dim row1 As Integer = e.RowIndex
         Dim rest1 As String = Me.DataGridView2.Rows(row1).Cells(3).Value.ToString
 
         ' Cells(3) holds the result; only free domains open the box, with the name from Cells(1).
         If rest1 = "未被注册" Then
-            Dim str As String = Me.DataGridView2.SelectedCells(0).RowIndex
+            Dim str As String = e.RowIndex
             Dim dn As String = Me.DataGridView2.Rows(str).Cells(1).Value.ToString
             With Me.NoRegDoBox1
                 ._ThisDomain = dn

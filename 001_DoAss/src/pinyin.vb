@@ -345,12 +345,12 @@ Public Class pinyin
 
     Private Sub DataGridView2_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellContentClick
         On Error Resume Next
-        Dim SelStr As String = Me.DataGridView2.SelectedCells(0).Value.ToString
+        Dim SelStr As String = Me.DataGridView2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString
         ' Opens the detail box only when the clicked cell holds the free-state text. The domain is
         ' read from column 1 of the same row.
         If SelStr = "未被注册" Then
             Dim RowI, Dstr
-            RowI = Me.DataGridView2.SelectedCells(0).RowIndex
+            RowI = e.RowIndex
             Dstr = Me.DataGridView2.Rows(RowI).Cells(1).Value.ToString
             NoRegDoBox1._ThisDomain = Dstr
             NoRegDoBox1._Vistable = True
