@@ -23,7 +23,6 @@ Public Class ScreenClickTests
 
     <Fact>
     Public Sub PinyinsPickersUnfoldFromTheirHeaderAndAPickReachesTheSelection()
-        SoftBuy = True
         Dim f As New pinyin
         f.Show()
         Dim groups As otherSet = f.BodyBox.Controls.OfType(Of otherSet)().Single(Function(o) o._SelType = 1)
