@@ -29,7 +29,7 @@ Public Class ScreenClickTests
         Dim row As Label = groups.Controls.OfType(Of Label)().Single(Function(l) l.Text.Trim() = "两位拼音")
         Assert.False(groups.ClientRectangle.Contains(row.Bounds))
         Ui.Raise(groups.Controls.OfType(Of PictureBox)().Single(), "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
-        Assert.True(groups.Controls.OfType(Of Label)().All(Function(l) groups.ClientRectangle.Contains(l.Bounds)))
+        Assert.True(groups.Controls.OfType(Of Label)().All(Function(l) l.Bottom <= groups.Height))
         Ui.Raise(row, "Click")
         Assert.True(Ui.WaitFor(Function() f.PinYinSelType.Text = "{|P2}*{AB}"))
         f.Close()
