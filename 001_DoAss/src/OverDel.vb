@@ -236,8 +236,8 @@ Partial Public Class OverDel
 
                 Dim newDoFr As New SingleDomain(re)
                 Dim NowTh As New Threading.Thread(AddressOf newDoFr.TovDomain)
-                NowTh.Start()
                 AddHandler newDoFr.MyEvent, AddressOf sDomain_MyEvent
+                NowTh.Start()
             Else
                 Dim de As New DelegateHandler(AddressOf ShowRuninfo)
                 Me.Invoke(de, "整理已经完成")

@@ -19,8 +19,8 @@ Public Class RobDelTh
             If InStr(NowDo, ".") Then
                 Dim sDomain As New SingleDomain(NowDo)
                 Dim doTh As New Threading.Thread(AddressOf sDomain.TroDomain)
-                doTh.Start()
                 AddHandler sDomain.MyEvent, AddressOf sDomain_MyEvent
+                doTh.Start()
             End If
         Next
         ' Raised once all threads have started, not when they have finished.

@@ -72,8 +72,8 @@ Public Class RobDomain
         Dim sgy As String = "http://domainsvc.example/softcilent/userlogin.asp?action=getqd&userid=" & CUSER & "&password=" & CPASS & "&ch=" & NowToStr()
         Dim ggg As New GetHtmlNew(sgy, "GB2312")
         Dim ThDo2 As New Threading.Thread(AddressOf ggg.GetHtmlSub)
-        ThDo2.Start()
         AddHandler ggg.MyEvent, AddressOf GetUrl_MyEvent
+        ThDo2.Start()
 
     End Sub
 
