@@ -44,7 +44,7 @@ Public Class ListTests
         f.Show()
         f.Button2.PerformClick()
         f.Button3.PerformClick()
-        Assert.Equal(2, Ui.Shown.Where(Function(s) s.Contains("非VIP用户无法保存未注册列表")).Count)
+        Assert.Equal(2, Ui.SaidTimes("非VIP用户无法保存未注册列表"))
 
         f.GetType().GetField("GetDoStr", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, "a.com" & vbLf & "b.info" & vbLf & "c.com.cn")
         Ui.Invoke(f, "GetInputStr")

@@ -52,7 +52,7 @@ Public Class PageTests
         f.DataGridView2.CurrentCell = f.DataGridView2.Rows(0).Cells(0)
         Ui.Invoke(f.DataGridView2, "OnCellClick", New DataGridViewCellEventArgs(3, free))
         Assert.Equal(f.DataGridView2.Rows(free).Cells(1).Value, f.Controls.OfType(Of NoRegDoBox)().Single()._ThisDomain)
-        Assert.True(Ui.WaitFor(Function() f.TextBox1.Text.EndsWith("page3.html") And Ui.Shown.Where(Function(s) s.Contains("当前任务已经完成")).Count() = 3, 90))
+        Assert.True(Ui.WaitFor(Function() f.TextBox1.Text.EndsWith("page3.html") And Ui.SaidTimes("当前任务已经完成") = 3, 90))
         Ui.Drain(15)
     End Sub
 End Class

@@ -18,17 +18,16 @@ Public Class RobDomainTests
         Ui.Stub("balance?userid=demouser&fen=0")
         ' Each task list is announced by a box from a worker thread. As a user does, the test waits
         ' for each box before the next step: under Mono, drawing on several threads at once can hang.
-        Dim boxes As Func(Of Integer) = Function() Ui.Shown.Where(Function(s) s.Contains("获取抢注域名")).Count()
         Dim f As New RobDomain
         f.Show()
-        Assert.True(Ui.WaitFor(Function() boxes() = 1))
+        Assert.True(Ui.WaitFor(Function() Ui.SaidTimes("获取抢注域名") = 1))
         Ui.Raise(f.NewBtn3, "Click")
         Assert.True(Ui.Said("域名输入为空，请核实"))
         For Each n As String In {"molu.com", snap}
-            Dim seen As Integer = boxes()
+            Dim seen As Integer = Ui.SaidTimes("获取抢注域名")
             f.TextBox1.Text = n
             Ui.Raise(f.NewBtn3, "Click")
-            Assert.True(Ui.WaitFor(Function() boxes() > seen))
+            Assert.True(Ui.WaitFor(Function() Ui.SaidTimes("获取抢注域名") > seen))
         Next
         Assert.True(Ui.WaitFor(Function() Row(f, "molu.com") IsNot Nothing And Row(f, snap) IsNot Nothing))
         Dim molu As DataGridViewRow = Row(f, "molu.com")

@@ -54,8 +54,13 @@ Public Module Ui
     End Sub
 
     Public Function Said(ByVal part As String) As Boolean
+        Return SaidTimes(part) > 0
+    End Function
+
+    ''' <summary>How many boxes so far held this text; the watcher adds to the list on its own thread.</summary>
+    Public Function SaidTimes(ByVal part As String) As Integer
         SyncLock Shown
-            Return Shown.Exists(Function(s) s.Contains(part))
+            Return Shown.Where(Function(s) s.Contains(part)).Count()
         End SyncLock
     End Function
 
