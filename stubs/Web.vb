@@ -2,8 +2,10 @@
 ' program's browser screens open, the snapping-task API, registration and billing, the
 ' pending-delete list, and a small site to crawl. Replies are built from the request and the
 ' stand-in's data; nothing is canned per test. Paths under /stub/ are for tests only: they set an
-' account paid, give it a balance, set the version DoAss is offered, or drop a registered name.
+' account paid, give it a balance, set the version DoAss is offered or the updater's list, or drop a
+' registered name.
 Module Web
+    Public UpdateList As String   ' the updater's list as /stub/list set it; Nothing serves data/update.html
     Sub Listen()
         Dim l As New HttpListener
         l.Prefixes.Add("http://*:80/")
@@ -43,6 +45,7 @@ Module Web
     ''' <summary>The update list, or a file it names: from data/files, or the current build of DoAss that start.sh puts in files/ beside this program.</summary>
     Function Update(ByVal host As String, ByVal file As String) As Byte()
         If file = "update.html" And host = "www.domainhelper.example" Then Return Gb.GetBytes(DoAssVersion)
+        If file = "update.html" And UpdateList IsNot Nothing Then Return Gb.GetBytes(UpdateList)
         If file = "update.html" Then Return IO.File.ReadAllBytes(Path.Combine(DataDir, "update.html"))
         For Each dir As String In New String() {Path.Combine(DataDir, "files"), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "files")}
             Dim full As String = Path.GetFullPath(Path.Combine(dir, file))
@@ -80,6 +83,9 @@ Module Web
             Case "/stub/version"
                 DoAssVersion = q("v") & "|"
                 Return "ok"
+            Case "/stub/list"
+                UpdateList = If(q("text") = "", Nothing, q("text"))
+                Return "ok"
             Case "/stub/drop"
                 SyncLock Lock
                     Registry.Remove(q("domain").ToLower())
@@ -93,7 +99,7 @@ Module Web
         Dim words() As String = {"market online travel", "music garden planet", "school energy design", "camera flower winter"}
         Dim linksTo As String = ""
         For i As Integer = 1 To 3
-            If i <> n Then linksTo &= "<a href=""http://" & host & "/page" & i & ".html"">page" & i & "</a> "
+            If i <> n Then linksTo &= "<a href=""page" & i & ".html"">page" & i & "</a> "
         Next
         Return Html(host & " " & n, "<p>" & words(n Mod 4) & "</p>" & linksTo)
     End Function

@@ -27,6 +27,24 @@ Public Class UpdaterTests
         Diagnostics.Process.GetProcessById(started).Kill()
     End Sub
 
+    <Fact>
+    Public Sub AListWithoutFilesOrAFailedDownloadIsToldAndStartsNothing()
+        Ui.Reset()
+        Try
+            Ui.Stub("list?text=13101901")
+            Dim f As New UpData.Form1()
+            f.Show()
+            Assert.True(Ui.WaitFor(Function() Ui.Said("无法获取更新列表")))
+            Ui.Stub("list?text=13101901|x|missing.txt")
+            f = New UpData.Form1()
+            f.Show()
+            Assert.True(Ui.WaitFor(Function() Ui.Said("下载失败：missing.txt")))
+            Assert.True(Ui.WaitFor(Function() Not f.Visible))
+        Finally
+            Ui.Stub("list?text=")
+        End Try
+    End Sub
+
     ''' <summary>The id of the process whose command line names this program file, or 0.</summary>
     Private Shared Function StartedFrom(ByVal exe As String) As Integer
         For Each d As String In IO.Directory.GetDirectories("/proc")

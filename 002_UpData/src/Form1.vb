@@ -45,6 +45,7 @@ Public Class Form1
         Const url As String = "http://updates.example/softdown/update.html"
         Dim webstr As String = htmlGetter.GetHTML(url, "GB2312")
         SBarr = Split(webstr, "|")
+        If UBound(SBarr) < 2 Then MsgBox("无法获取更新列表：" & webstr) : Me.Close() : Exit Sub
         RunNums = 2
         FileName = SBarr(RunNums)
         MainFileName = FileName
@@ -77,6 +78,7 @@ Public Class Form1
         myWebclient.DownloadFileAsync(New Uri(strURL), DiskPath)
     End Sub
     Private Sub myWebclient_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles myWebclient.DownloadFileCompleted
+        If e.Error IsNot Nothing Then MsgBox("下载失败：" & FileName & " " & e.Error.Message) : Me.Close() : Exit Sub
         RunNums += 1
         If RunNums <= FileNums Then
             FileName = SBarr(RunNums)
