@@ -21,6 +21,20 @@ Public Class LoginTests
     End Sub
 
     <Fact>
+    Public Sub AnUpdateListWithoutAVersionNumberLeavesLoginUp()
+        Ui.Stub("version?v=ERROR")
+        Try
+            Dim f As New Login
+            f.Show()
+            Ui.Drain(3)
+            Assert.True(f.Visible)
+            f.Close()
+        Finally
+            Ui.Stub("version?v=13101901")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub RegisterButtonOpensTheRegistrationScreen()
         Dim f As New Login
         f.Show()

@@ -214,7 +214,7 @@ Public Class Login
         Dim bb() As String = Split(aa, "|")
         Dim cc As String = bb(0)
         ' 本机版本号 小于 服务器版本号时
-        If SoftBios < CDbl(cc) Then
+        If IsNumeric(cc) AndAlso SoftBios < CDbl(cc) Then
             Dim d As New DelegateHandler(AddressOf ShowUpdata)
             Me.Invoke(d, "me")
         End If
