@@ -1,6 +1,6 @@
 ' Stand-in WHOIS server (TCP 43) for every WHOIS host in Module1.WhoisTable. It answers from the
-' stand-in's registry: a name it does not hold is free. Each answer goes out in one write of at
-' least 64 bytes, then the socket closes, as domain.doWhoisQuery expects.
+' stand-in's registry: a name it does not hold is free, in one short line. Each answer goes out in
+' one write, then the socket closes.
 Imports System.Net.Sockets
 
 Module Whois
@@ -26,7 +26,6 @@ Module Whois
                 text = "Domain Name: " & name.ToUpper() & vbCrLf & "Domain Status: " & r(0) & vbCrLf & _
                     "Creation Date: " & r(1) & vbCrLf & "Updated Date: " & r(2) & vbCrLf & "Expiration Date: " & r(3) & vbCrLf
             End If
-            text = text & ">>> Last update of whois database: " & Now.ToString("yyyy-MM-dd") & " <<<" & vbCrLf
             Dim b() As Byte = Encoding.UTF8.GetBytes(text)
             s.Write(b, 0, b.Length)
         Catch ex As Exception

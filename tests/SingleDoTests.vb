@@ -39,4 +39,16 @@ Public Class SingleDoTests
         Assert.True(Ui.Said("请输入你要查询的域名"))
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub AWhoisServerThatCannotBeReachedGivesNoAnswer()
+        Dim table As String = WhoisTable
+        Try
+            ' Nothing on this machine serves WHOIS on its IPv6 loopback.
+            WhoisTable = "|zz,::1|"
+            Assert.Equal("sErr", New domain("a.zz").DoMainIsReg())
+        Finally
+            WhoisTable = table
+        End Try
+    End Sub
 End Class

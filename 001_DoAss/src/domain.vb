@@ -215,7 +215,7 @@ Public Class domain
 
                 Dim i As Integer
                 i = whois.Read(bytes, 0, client.ReceiveBufferSize)
-                Do While i >= 64
+                Do While i > 0
                     result = result & System.Text.Encoding.UTF8.GetString(bytes, 0, i)
                     i = whois.Read(bytes, 0, client.ReceiveBufferSize)
                 Loop
@@ -229,8 +229,9 @@ Public Class domain
 
             End If
         Catch
-            ' Any connect or stream exception ends up as "ServerErr".
-            result = "ServerErr"
+            ' Any connect or stream exception gives no reply, which DoMainIsReg retries and then
+            ' reports as "sErr".
+            result = ""
         End Try
 
         client.Close()
@@ -289,8 +290,7 @@ Public Class domain
 
         st = LCase(DoMainInfo(NowDo))
         Dim si As Integer
-        ' Only an empty reply is retried, up to six more times. Error strings such as "ServerErr"
-        ' are not empty and go straight to the pattern test.
+        ' Only an empty reply, as a failed connection gives, is retried, up to six more times.
         While st = ""
             st = LCase(DoMainInfo(NowDo))
             si = si + 1
@@ -380,6 +380,8 @@ Public Class domain
             Dim sr As StreamReader = New StreamReader(WebResp.GetResponseStream())
 
             sResult = sr.ReadToEnd()
+            sr.Close()
+            WebResp.Close()
 
         Catch ex As Exception
             sResult = "ERROR! " & ex.Message.ToString
