@@ -30,6 +30,16 @@ Public Class PageTests
     End Sub
 
     <Fact>
+    Public Sub APageIsReadInItsOwnCodeAndAHostOnlyAddressKeepsItsHostInLinks()
+        Dim links As New List(Of String)
+        Dim g As New GetHtmlNew("http://top.baidu.com", "UTF-8")
+        AddHandler g.GetEvents, Sub(re, ty) If ty = "Url" Then links.Add(re)
+        g.GetUrl()
+        Assert.Contains("http://top.baidu.com/page1.html", links)
+        Assert.Contains("用户：demouser", New GetHtmlNew("http://www.domainhelper.example/cilent120501/myinfo.asp?userid=demouser", "GB2312").GetPageCode())
+    End Sub
+
+    <Fact>
     Public Sub BaiduCrawlsThePageThenItsLinksForAPayingUserAndLocksTheUrlForOthers()
         Ui.Reset()
         Ui.LogIn(False)

@@ -24,7 +24,7 @@ Module GetDoOtr
         sContent = "[^A-Za-z0-9-]+$"
         regex = New Regex(sContent)
         Dim mcontent As String = ""
-        sMatches = regex.Matches(inputstr)
+        sMatches = regex.Matches(iStrings)
         For i As Integer = 0 To sMatches.Count - 1
             mcontent = sMatches(i).Value
         Next
@@ -186,7 +186,7 @@ Module GetDoOtr
         str = UCase(str)
         ' "(.|\n)" lets the lazy match span lines and stop at the first end marker after the start
         ' marker.
-        mstr = FirstStr & "(.|\n)*?" & SecondStr
+        mstr = System.Text.RegularExpressions.Regex.Escape(FirstStr) & "(.|\n)*?" & System.Text.RegularExpressions.Regex.Escape(SecondStr)
 
         Tstr = ""
         Dim tmpregex As New System.Text.RegularExpressions.Regex(mstr)

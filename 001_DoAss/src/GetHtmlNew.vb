@@ -15,6 +15,7 @@ Public Class GetHtmlNew
     Public Sub New(ByVal sp As String, ByVal ct As String)
         strPage = sp
         TheUrlLeft = Replace(sp, "http://", "")
+        If InStr(TheUrlLeft, "/") = 0 Then TheUrlLeft = TheUrlLeft & "/"
         TheUrlLeft = Left(TheUrlLeft, InStrRev(TheUrlLeft, "/"))
         TheUrlLeft = "http://" & TheUrlLeft
         CodeType = ct
@@ -29,7 +30,7 @@ Public Class GetHtmlNew
 
             Dim responses As HttpWebResponse = requests.GetResponse()
 
-            Dim strstream As New StreamReader(responses.GetResponseStream, System.Text.Encoding.Default)
+            Dim strstream As New StreamReader(responses.GetResponseStream, System.Text.Encoding.GetEncoding(CodeType))
 
             strResult = strstream.ReadToEnd()
             requests.Abort()
@@ -70,7 +71,7 @@ Public Class GetHtmlNew
             tmpstr2 = Replace(sMatches(i).Value, "<a href=", "")
             tmpstr2 = System.Text.RegularExpressions.Regex.Replace(tmpstr2, "\s|>|\""", "")
             If tmpstr2 <> "" Then
-                If InStr(tmpstr2, "http://") <= 0 Then
+                If InStr(tmpstr2, "http://") <= 0 And InStr(tmpstr2, "https://") <= 0 Then
                     tmpstr2 = TheUrlLeft & tmpstr2
                 End If
                 ' This blocks the calling thread for 100 ms per link, so 50 links take at least 5
