@@ -12,6 +12,7 @@ Public Class ListTests
         Dim names = Enumerable.Range(0, 10).Select(Function(i) f.DataGridView2.Rows(i).Cells(1).Value).ToList()
         Assert.Equal(Enumerable.Range(0, 10).Select(Function(i) "snap" & i & ".com"), names)
         Assert.Equal("未被注册", f.DataGridView2.Rows(9).Cells(3).Value)
+        Assert.True(Ui.WaitFor(Function() f.Button1.Text = "开始查询"))
         f.DataGridView2.CurrentCell = f.DataGridView2.Rows(0).Cells(0)
         Ui.Invoke(f.DataGridView2, "OnCellClick", New DataGridViewCellEventArgs(3, 9))
         Assert.Equal("snap9.com", f.Controls.OfType(Of NoRegDoBox)().Single()._ThisDomain)
@@ -57,8 +58,26 @@ Public Class ListTests
         Assert.True(Ui.WaitFor(Function() f.DataGridView2.Rows.Count = 4, 60))
         Assert.Equal({"zzqx.com", "zzqx.net", "missu.com"}.OrderBy(Function(s) s), f.NoDoList.Items.Cast(Of String)().OrderBy(Function(s) s))
         f.Button3.PerformClick()
+        Assert.True(Ui.Said("文件保存成功"))
         Dim saved As String = IO.Directory.GetFiles(IO.Path.Combine(Application.StartupPath, "输入查询未注册域名")).OrderBy(Function(s) s).Last()
         Assert.Equal(3, IO.File.ReadAllLines(saved).Count(Function(l) l.Contains(".")))
+
+        ' A new query while one runs: only its own names reach the grid.
+        f.TextBox1.Text = "snapa,snapb,snapc,snapd,snape,snapf"
+        f.Button1.PerformClick()
+        f.TextBox1.Text = "zzqx"
+        f.Button1.PerformClick()
+        Ui.Drain(5)
+        Assert.Equal({"zzqx.com", "zzqx.net"}, f.DataGridView2.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)).OrderBy(Function(s) s))
+
+        Dim folder As String = IO.Path.GetDirectoryName(saved)
+        IO.Directory.Move(folder, folder & ".away")
+        Try
+            f.Button3.PerformClick()
+            Assert.True(Ui.Said("文件保存失败"))
+        Finally
+            IO.Directory.Move(folder & ".away", folder)
+        End Try
         f.Close()
     End Sub
 End Class

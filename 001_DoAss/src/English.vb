@@ -297,10 +297,10 @@ Public Class English
         Next
         ' The file goes into a subfolder of the startup path, named by TIMEFILE.
         Dim TxtName As String = Application.StartupPath & "\英语域名查询结果\" & TIMEFILE()
-        RemDolist(TxtName, AllContent)
-        MsgBox("文件保存成功，路径为：" & TxtName)
+        Dim saved As String = RemDolist(TxtName, AllContent)
+        If saved = "OK" Then MsgBox("文件保存成功，路径为：" & TxtName) Else MsgBox("文件保存失败，路径为：" & TxtName)
     End Sub
-    Private Sub RemDolist(ByVal TxtPath As String, ByVal TxtValue As String)
+    Private Function RemDolist(ByVal TxtPath As String, ByVal TxtValue As String) As String
         '保存文件
         If blnFileExist(TxtPath) = False Then
             Dim sw As New IO.StreamWriter(TxtPath)
@@ -309,7 +309,8 @@ Public Class English
         End If
         Dim rTR As String
         rTR = writetext(TxtPath, 2, TxtValue)
-    End Sub
+        Return rTR
+    End Function
     Private Function blnDirExist(ByVal strPath As String) As Boolean
         '检测文件夹是否存在
         Dim strArr() As String = strPath.Split("\")

@@ -50,15 +50,20 @@ Public Class InputTxt
         End If
     End Sub
     Dim nowFile As String
+    Dim theBz As BiaoZhun
     Private Sub NewBtn2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NewBtn2.Click
         On Error Resume Next
+        ' The previous run's lookups may still answer: those already under way land before the
+        ' grid is cleared and a new file is named, and none after.
+        If theBz IsNot Nothing Then RemoveHandler theBz.myEvents, AddressOf TheBz_myEvents
+        Application.DoEvents()
         ' Resetting the counter together with Rows.Clear keeps the next row index at 0.
         DoNums = 0
         nowFile = NowToStr()
         DataGridView2.Rows.Clear()
         RunBox.SplitterDistance = 168
         Dim ss As String = TextBox1.Text
-        Dim theBz As BiaoZhun = New BiaoZhun(ss, SelDo)
+        theBz = New BiaoZhun(ss, SelDo)
         Dim th As New Threading.Thread(AddressOf theBz.Rep)
         ' The handler is attached before Start, so records raised as soon as the thread starts are
         ' not missed.

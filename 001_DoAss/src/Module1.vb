@@ -94,7 +94,7 @@ Module Module1
             w = Nothing
             fs.Close()
             fs = Nothing
-            Return "Fail"
+            Return "OK"
         Catch ex As Exception
             Return "Fail"
         End Try
@@ -341,7 +341,7 @@ Module Module1
         s = s & ".ee:爱沙尼亚|.eg:埃及|.eh:西撒哈拉|.er:厄立特利亚|.es:西班牙|.et:埃塞俄比亚|.fi:芬兰|.fj:斐济|.fk:马尔维那斯群岛|.fm:密克罗尼西亚|.fr:法国|"
         s = s & ".ga:加蓬|.gb:英国|.gd:格林纳达|.ge:乔治亚|.gf:法属圭亚那|.gh:加纳|.gi:直布罗陀|.gl:格陵兰（岛）|.gm:赞比亚|.gn:几内亚|.gp:瓜德罗普|.gq:赤道几内亚|"
         s = s & ".gr:希腊|.gt:危地马拉|.gu:关岛|.gw:几内亚比绍|.gy:圭亚那|.hk:香港|.hn:洪都拉斯|.hr:克罗地亚|.ht:海地|.hu:匈牙利|.id:印度尼西亚|.ie:爱尔兰|.il:以色列|.in:印度|"
-        s = s & ".iq:伊拉克|.ir:伊朗|.is:冰岛|.it:意大利|.jm:牙买加|.jo:约旦|.jp:曰本|.ke:肯尼亚|.kh:柬埔寨|.km:科摩罗群岛|.kp:韩国|.kr:北朝鲜|.kw:科威特|.ky:开曼群岛|"
+        s = s & ".iq:伊拉克|.ir:伊朗|.is:冰岛|.it:意大利|.jm:牙买加|.jo:约旦|.jp:曰本|.ke:肯尼亚|.kh:柬埔寨|.km:科摩罗群岛|.kp:北朝鲜|.kr:韩国|.kw:科威特|.ky:开曼群岛|"
         s = s & ".kz:哈萨克斯坦|.la:老挝|.lb:黎巴嫩|.lc:圣路西亚|.li:列支敦士登|.lk:斯里兰卡|.lr:利比里亚|.ls:莱索托|.lt:立陶宛|.lu:卢森堡|.lv:拉托维亚|"
         s = s & ".ly:利比亚|.ma:摩洛哥|.mc:摩纳哥|.md:摩尔多瓦|.me:黑山|.mg:马达加斯加|.mh:马绍尔群岛|.ml:马里|.mn:蒙古|.mo:澳门|.mp:南马利亚那群岛|"
         s = s & ".mq:马提尼克岛|.mr:毛里塔尼亚|.ms:蒙特塞拉特克岛|.mt:马耳他|.mu:毛里求斯|.mv:马尔代夫|.mw:马拉维|.mx:墨西哥|.my:马来西亚|.mz:莫桑比克|"

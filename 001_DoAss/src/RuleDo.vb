@@ -13,6 +13,7 @@ Public Class RuleDo
     Dim onlyNo As Boolean = False
     Dim MyDelegate As ThreadStart
     Dim MyThread As Thread
+    Dim myDo As NewDoTh
     Dim ReList As New ArrayList
     Dim BulidRun As Boolean = False
     Dim GridRunNum As Integer = 0
@@ -70,6 +71,10 @@ Public Class RuleDo
             MsgBox("程序是多线程异步操作，所以，在运行过程中停止程序可能要延迟一段时间，但不会影响的程序的执行，请安心")
             Exit Sub
         End If
+        ' The previous run's lookups may still answer: those already under way land before the
+        ' grid is cleared, and none after.
+        If myDo IsNot Nothing Then RemoveHandler myDo.MyEvent, AddressOf MyRule_MyEvent
+        Application.DoEvents()
         DoNums = 0
         ReList.Clear()
         DataGridView2.Rows.Clear()
@@ -79,7 +84,7 @@ Public Class RuleDo
         NowName = NowToStr()
 
         DataGridView2.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
-        Dim myDo As New NewDoTh(RunStr, "规则查询未注册域名")
+        myDo = New NewDoTh(RunStr, "规则查询未注册域名")
         MyDelegate = New ThreadStart(AddressOf myDo.AllRun)
         MyThread = New Thread(MyDelegate)
         MyThread.Start()
@@ -91,6 +96,9 @@ Public Class RuleDo
                 ' MyEvent is raised on the worker thread, so each result is passed to the UI
                 ' thread through Invoke. "RunOver" marks the end and adds no row.
                 Me.Invoke(New DelegateHandler(AddressOf GridViewCmd2), re)
+            Else
+                ' The run is over, so the next click starts a new one.
+                Me.Invoke(New MethodInvoker(Sub() Button1.Text = "开始查询"))
             End If
         Catch ex As Exception
 

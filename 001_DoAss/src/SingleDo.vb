@@ -24,6 +24,7 @@ Public Class SingleDo
     Private SelectDomain As String = ""
     Private MyDelegate As ThreadStart '当前窗体的线程委托
     Private MyThread As System.Threading.Thread '当前窗体的线程
+    Private DoTh As NewDoTh
     Private NoRegDoBox1 As NoRegDoBox
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -60,12 +61,15 @@ Public Class SingleDo
         ' Stops the previous search so its late results do not land in the cleared grid. On the
         ' first click MyThread is Nothing, and On Error Resume Next carries on past this line.
         MyThread.Abort()
+        ' The previous run's lookups may still answer: those already under way land before the
+        ' grid is cleared, and none after.
+        If DoTh IsNot Nothing Then RemoveHandler DoTh.MyEvent, AddressOf MyRule_MyEvent
+        Application.DoEvents()
         DoNums = 0
         DataGridView2.Rows.Clear()
         InputStr = TextBox1.Text
         Dim inum As Integer = UBound(WhoisArr, 1)
 
-        Dim DoTh As NewDoTh
         Dim abDo As String
         abDo = Me.TextBox1.Text
         abDo = Trim(abDo)

@@ -52,6 +52,10 @@ Public Class pInput
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         BulidRun = False
+        ' The previous run's lookups may still answer: those already under way land before the
+        ' grid is cleared, and none after.
+        If myRule IsNot Nothing Then RemoveHandler myRule.MyEvent, AddressOf MyRule_MyEvent
+        Application.DoEvents()
         ' GridViewCmd2 writes to row DoNums - 1, so this counter must restart with the grid
         ' cleared below.
         DoNums = 0
@@ -74,7 +78,7 @@ Public Class pInput
         ' give "missu,chaoji|.com|" before ThisReplaceStr.
         NewStr = StrLeft & "|" & StrRight
 
-        Dim myRule As New NewDoTh(NewStr, "输入查询未注册域名")
+        myRule = New NewDoTh(NewStr, "输入查询未注册域名")
         MyDelegate = New System.Threading.ThreadStart(AddressOf myRule.AllRun)
         MyThread = New System.Threading.Thread(MyDelegate)
         MyThread.Start()
@@ -255,20 +259,22 @@ Public Class pInput
         Dim TxtPath As String
         ' Each save gets a new file named by TIMEFILE under the startup folder.
         TxtPath = System.Windows.Forms.Application.StartupPath & "\输入查询未注册域名\" & TIMEFILE()
-        RemDolist(TxtPath, ListDo)
-        MsgBox("文件保存成功，路径为：" & TxtPath)
+        Dim saved As String = RemDolist(TxtPath, ListDo)
+        If saved = "OK" Then MsgBox("文件保存成功，路径为：" & TxtPath) Else MsgBox("文件保存失败，路径为：" & TxtPath)
     End Sub
-    Private Sub RemDolist(ByVal TxtPath As String, ByVal TxtValue As String)
+    Private Function RemDolist(ByVal TxtPath As String, ByVal TxtValue As String) As String
         If blnFileExist(TxtPath) = False Then
             Dim sw As New System.IO.StreamWriter(TxtPath)
             sw.WriteLine("")
             sw.Close()
         End If
         Dim bb As String = writetext(TxtPath, 2, TxtValue)
-    End Sub
+        Return bb
+    End Function
     Public Delegate Sub DelegateHandler(ByVal str As String)
     Dim MyDelegate As System.Threading.ThreadStart
     Dim MyThread As System.Threading.Thread
+    Dim myRule As NewDoTh
     Dim NoRegDoBox1 As New NoRegDoBox
 
 End Class

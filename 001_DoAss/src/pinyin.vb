@@ -13,6 +13,7 @@ Public Class pinyin
 
     Dim MyDelegate As ThreadStart
     Dim MyThread As Thread
+    Dim MyPinyin As NewDoTh
 
     Dim Gid As Double = 0
     Dim myDoCmd As domain
@@ -225,7 +226,7 @@ Public Class pinyin
                 Select Case UBound(PinGroup)
                     Case 2
                         IsABAB = True
-                        MsgBox("该功能正在开发中")
+                        MsgBox("该功能正在开发中") : Exit Sub
                     Case Else
                         MsgBox("ABAB模式只针对双拼音查询方式，其他方式默认采用AB模式")
                         Doins = ReplacePstr(PinSelSel1)
@@ -233,6 +234,10 @@ Public Class pinyin
             Case Else
                 Doins = ReplacePstr(PinSelSel1)
         End Select
+        ' The previous run's lookups may still answer: those already under way land before the
+        ' grid is cleared, and none after.
+        If MyPinyin IsNot Nothing Then RemoveHandler MyPinyin.MyEvent, AddressOf MyRule_MyEvent
+        Application.DoEvents()
         ' Resetting Gid together with the grid makes GridViewCmd2 refill rows from index 0.
         Gid = 0
         DataGridView2.Rows.Clear()
@@ -258,7 +263,7 @@ Public Class pinyin
         InputStr = Doins
         ' The worker runs on its own thread. Results come back through MyEvent, one call per
         ' domain.
-        Dim MyPinyin As New NewDoTh(InputStr, "拼音域名查询结果")
+        MyPinyin = New NewDoTh(InputStr, "拼音域名查询结果")
         MyDelegate = New ThreadStart(AddressOf MyPinyin.AllRun)
         MyThread = New Thread(MyDelegate)
         MyThread.Start()
@@ -390,10 +395,10 @@ Public Class pinyin
         Next
         ' The file goes under the startup folder in a subfolder, with a name taken from TIMEFILE.
         Dim dz As String = Application.StartupPath & "\拼音域名查询结果\" & TIMEFILE()
-        RemDolist(dz, dt)
-        MsgBox("文件保存成功，路径为：" & dz)
+        Dim saved As String = RemDolist(dz, dt)
+        If saved = "OK" Then MsgBox("文件保存成功，路径为：" & dz) Else MsgBox("文件保存失败，路径为：" & dz)
     End Sub
-    Private Sub RemDolist(ByVal TxtPath As String, ByVal TxtValue As String)
+    Private Function RemDolist(ByVal TxtPath As String, ByVal TxtValue As String) As String
         Dim Endstr As String
         ' If the file is missing, it is created holding one empty line before writetext is called.
         If blnFileExist(TxtPath) = False Then
@@ -402,7 +407,8 @@ Public Class pinyin
             sw.Close()
         End If
         Endstr = writetext(TxtPath, 2, TxtValue)
-    End Sub
+        Return Endstr
+    End Function
 
     Private Function blnDirExist(ByVal strPath As String) As Boolean
         ' Drops the last path segment and tests the folder that contains it, e.g. "C:\a\b.txt"
