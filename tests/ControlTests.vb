@@ -29,6 +29,7 @@ Public Class ControlTests
     Public Sub WordsAreCutOnAnyPunctuationAndPaidResultsAreSavedInFilesOf5000()
         Assert.Equal("the,google,market,go,中文", ReplaceLR(ReplaceAb("the google, market: go!中文"), ","))
         Assert.Equal("a|b", ReplaceC("|a|b|a||", "|"))
+        Assert.Equal("", replaceTS(ChrW(&H201C)) & replaceTS(ChrW(&H201D)))
         Dim name As String = "t" & Now.Ticks
         Dim dir As String = IO.Path.Combine(Application.StartupPath, "词条域名查询结果")
         SoftBuy = False
@@ -39,6 +40,16 @@ Public Class ControlTests
         SaveCsv("词条域名查询结果", name, 5000, 5000, "v|v.com|已经注册")
         Assert.Contains("w,w.com,未被注册", IO.File.ReadAllText(IO.Path.Combine(dir, name & "-0.csv")))
         Assert.Contains("v,v.com,已经注册", IO.File.ReadAllText(IO.Path.Combine(dir, name & "-1.csv")))
+    End Sub
+
+    <Fact>
+    Public Sub APasswordBoxHidesItsTextEvenWithoutABackground()
+        Dim f As New Form
+        Dim b As New MyInputBox With {._IsPassword = True}
+        f.Controls.Add(b)
+        f.Show()
+        Assert.Equal("*"c, b.MyBoxName.PasswordChar)
+        f.Close()
     End Sub
 
     <Fact>

@@ -17,4 +17,24 @@ Public Class MenuTests
             If before.Name <> screen Then Assert.False(before.Visible, btn)
         Next
     End Sub
+
+    <Fact>
+    Public Sub APressLeavesTheBarWhereItIsAndADragEndsWithTheMenu()
+        Dim home As New CmdList
+        home.Show()
+        Dim m As myVscrollX = Menu(home)
+        Dim drag = Sub(what As String, y As Integer) Ui.Raise(m, what, New MouseEventArgs(MouseButtons.Left, 1, 5, y, 0))
+        drag("MouseDown", m.PictureBox4.Top + 10)
+        drag("MouseMove", m.PictureBox4.Top + 110)
+        Assert.True(Ui.WaitFor(Function() m.PictureBox4.Top > 50))
+        drag("MouseUp", 0)
+        Dim top As Integer = m.PictureBox4.Top
+        drag("MouseDown", top + 20)
+        Ui.Drain(1)
+        Assert.Equal(top, m.PictureBox4.Top)
+
+        Dim mover As Threading.Thread = m.GetType().GetField("MoveTh", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m)
+        home.Close()
+        Assert.True(Ui.WaitFor(Function() Not mover.IsAlive, 5))
+    End Sub
 End Class

@@ -73,10 +73,14 @@ Public Class SkinTests
         Dim l As New ZenleTor.TopMenuLi With {.Width = 103, .Height = 40}
         Dim picked As New List(Of Integer)
         AddHandler l.MenuAct, Sub(re) picked.Add(re)
-        For Each n As String In {"一", "二", "三", "四"}
+        l.AddMenu(New ZenleTor.MenuValue(New Bitmap(16, 16), "一"))
+        Dim first As Control = l.Controls(0)
+        For Each n As String In {"二", "三", "四"}
             l.AddMenu(New ZenleTor.MenuValue(New Bitmap(16, 16), n))
         Next
         Dim items = l.Controls.OfType(Of ZenleTor.TopMenu)().ToList()
+        Assert.Equal(4, items.Count)
+        Assert.True(first.IsDisposed)
         Assert.Equal({25, 25, 25, 28}, items.Select(Function(b) b.Width))
         Assert.Equal({0, 25, 50, 75}, items.Select(Function(b) b.Left))
         Assert.Equal("三", items(2)._MyLabelT)

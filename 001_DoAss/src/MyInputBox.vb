@@ -37,13 +37,13 @@ Public Class MyInputBox
 
     Private Sub MyInputBox_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MyBoxName.Visible = False
+        If IsPassword Then
+            MyBoxName.PasswordChar = "*"
+        End If
         Try
             Me.BackgroundImage = New Bitmap(Me.BgPic)
             Me.Width = Me.BgPic.Width
             Me.Height = Me.BgPic.Height
-            If IsPassword Then
-                MyBoxName.PasswordChar = "*"
-            End If
         Catch ex As Exception
             ex = Nothing
         End Try

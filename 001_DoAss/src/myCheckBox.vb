@@ -6,6 +6,7 @@ Public Class myCheckBox
         End Get
         Set(ByVal value As Integer)
             CheckValue = value
+            PictureBox1.Image = If(value = 1, My.Resources.LOGIN_COMBO1, My.Resources.LOGIN_COMBO0)
         End Set
     End Property
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click

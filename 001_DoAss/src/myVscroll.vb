@@ -55,20 +55,27 @@ Public Class myVscroll
 
             Dim g As Graphics = Me.CreateGraphics
             Try
+                ' The whole control is drawn anew, so the thumb at its old place goes.
+                g.Clear(Me.BackColor)
                 Dim bt As New Bitmap(My.Resources.FrameLeft)
                 g.DrawImage(bt, 25, 0, bt.Width, Me.Height)
+                bt.Dispose()
 
                 bt = New Bitmap(My.Resources.Shape_48_1)
                 g.DrawImage(bt, 0, 5, bt.Width, bt.Height)
+                bt.Dispose()
 
                 bt = New Bitmap(My.Resources.Shape_48_2)
                 g.DrawImage(bt, 0, Me.Height - 19, bt.Width, bt.Height)
+                bt.Dispose()
 
                 bt = New Bitmap(My.Resources.Shape1)
                 g.DrawImage(bt, 0, ShapeT, bt.Width, bt.Height)
+                bt.Dispose()
             Catch ex As Exception
 
             End Try
+            g.Dispose()
         End If
 
 

@@ -62,6 +62,8 @@ Public Class myVscrollX
         ' A press anywhere on the control's own surface starts a drag, not only a press on the
         ' bar.
         Me.MouseOnShare = e.Y - PictureBox4.Top
+        ' The bar stays put until the pointer moves.
+        Me.OldEy = e.Y
         MouseIsMove = True
         ' Each press starts a new worker thread.
         MoveTh = New Threading.Thread(AddressOf MoveBar)
@@ -89,9 +91,9 @@ Public Class myVscrollX
     End Sub
     Private Sub MoveBar()
         ' Errors inside the loop are ignored, and it keeps calling Invoke until MouseIsMove turns
-        ' false.
+        ' false or the control is gone.
         On Error Resume Next
-        While MouseIsMove
+        While MouseIsMove And Not Me.IsDisposed
             Application.DoEvents()
             ' Subtracting the grab offset keeps the bar from jumping under the cursor. A press at
             ' Y 150 with the bar top at 100 gives an offset of 50, so the mouse at 300 puts the

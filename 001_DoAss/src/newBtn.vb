@@ -133,6 +133,8 @@ Public Class newBtn
             ' The text box starts just right of the icon at 12 + (h - 24), is W - h wide, and is
             ' centred both ways.
             g.DrawString(MyLabelT, f, sbr, New System.Drawing.RectangleF(12 + (h - 24), 0, W - h, h), sF)
+            g.Dispose() : sbr.Dispose() : f.Dispose() : sF.Dispose() : MyPic2.Dispose()
+            If Me.BackgroundImage IsNot Nothing Then Me.BackgroundImage.Dispose()
             Me.BackgroundImage = MyPic
         Catch ex As Exception
             Exit Sub

@@ -28,6 +28,10 @@ Public Class TopMenuLi
     End Sub
 
     Private Sub ShowMenu()
+        ' The old buttons are disposed, which also takes them off the control.
+        Do While Me.Controls.Count > 0
+            Me.Controls(0).Dispose()
+        Loop
         Me.Controls.Clear()
         Dim mw, Lm, n, Fm As Integer
         Dim Hs As Integer
