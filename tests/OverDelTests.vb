@@ -38,6 +38,16 @@ Public Class OverDelTests
         Assert.Equal(wanted.OrderBy(Function(s) s), rows.Select(Function(r) CStr(r.Cells(1).Value)).OrderBy(Function(s) s))
         Assert.Contains(rows, Function(r) r.Cells(3).Value = "未被注册")
         Assert.Contains(rows, Function(r) r.Cells(3).Value = "已经注册")
+
+        ' A download that cannot be saved is told on the loading bar.
+        Dim folder As String = IO.Path.GetDirectoryName(list)
+        IO.Directory.Move(folder, folder & ".away")
+        Try
+            f.Button1.PerformClick()
+            Assert.True(Ui.WaitFor(Function() f.Loading1._LoadInfo = "下载失败，请稍后再试", 30))
+        Finally
+            IO.Directory.Move(folder & ".away", folder)
+        End Try
     End Sub
 
     <Fact>

@@ -51,11 +51,13 @@ Partial Public Class OverDel
     ''' <param name="sender"></param>
     ''' <param name="e">下载完成事件参数</param>
     Private Sub myWebclient_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles myWebclient.DownloadFileCompleted
-        If e.Error Is Nothing Then
+        If e.Error Is Nothing And Not e.Cancelled Then
 
             ' The list is processed only when the download finished without error. On failure
-            ' nothing else runs, and the loading bar stays visible.
+            ' the loading bar shows why.
             RunallTH(Application.StartupPath & "\每日下载待删除域名\" & FileName)
+        Else
+            ShowInfo("下载失败，请稍后再试")
         End If
     End Sub
 
@@ -79,12 +81,11 @@ Partial Public Class OverDel
         Dim totalBytes As Double = 0
         totalBytes = e.TotalBytesToReceive
         m_lngDocSize = e.BytesReceived
-        ' A response under 100,000 bytes is not taken as the real list, so a new download is
-        ' started through GetDodate. This check runs on every progress event, not only once per
-        ' download.
-        If totalBytes < 100000 Then
+        ' A response under 100,000 bytes is not taken as the real list, so its download is
+        ' cancelled. A server that gives no size (-1) is not taken as small.
+        If totalBytes >= 0 And totalBytes < 100000 Then
             ServerId += 1
-            GetDodate(ServerId)
+            myWebclient.CancelAsync()
         End If
         Loading1._LoadInfo = "已完成" & e.ProgressPercentage & "%，数据正在下载中，请耐心等待……"
 
