@@ -195,8 +195,9 @@ Public Class BaiduSeting
   Private Function CheckPara(ByVal ThisPara As String, ByVal Numb As String, ByVal ChaParaIsSel As Boolean, ByVal ParaIsSort As Boolean) As String
     If ChaParaIsSel = False Then
       ' This is plain substring removal, so a token must not occur inside another token of the
-      ' same list.
-      ThisPara = Replace(ThisPara, Numb, "")
+      ' same list. A sorted list, or the start value "1", has no trailing comma, so one is added
+      ' first to let the last token match.
+      ThisPara = Replace(ThisPara & ",", Numb, "")
     Else
       ThisPara = ThisPara + "," + Numb
     End If

@@ -49,6 +49,7 @@ Public Class CnToChar
                     tempJpin = chongzuPY(tempJpin, "|" & tempStr)
                     tempZhanshi = tempZhanshi & replaceTS(tempStr)
                 End If
+                myDataReader.Close()
                 myDataReader = Nothing
             Catch ex As Exception
             End Try

@@ -8,8 +8,10 @@ Module Module2
     Public Class FStream
         Const SIZE As Integer = 2048
         Public Shared Sub DealBigFile(ByVal fileName As String)
+            ' Each run writes a fresh copy, not one appended to the last.
+            File.Delete("c:\a.rar")
             Using fs As New FileStream(fileName, FileMode.Open, FileAccess.Read)
-                Dim alreadyReadTotal As Integer = 0
+                Dim alreadyReadTotal As Long = 0
                 Dim readCount As Integer = 0
                 Do
                     ' A fresh buffer each pass, since the last may have been shrunk.

@@ -35,7 +35,7 @@ Public Class MyBill
     Private Sub WebBrowser1_Navigating(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserNavigatingEventArgs) Handles WebBrowser1.Navigating
         Dim URLTXT As String = e.Url.ToString()
         If InStr(URLTXT, "userbill") <= 0 And Len(URLTXT) >= 50 Then
-            System.Diagnostics.Process.Start(URLTXT)
+            If e.Url.Scheme = Uri.UriSchemeHttp Or e.Url.Scheme = Uri.UriSchemeHttps Then System.Diagnostics.Process.Start(URLTXT)
             e.Cancel = True
         End If
     End Sub

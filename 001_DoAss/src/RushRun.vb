@@ -140,7 +140,7 @@ Public Class RushRun
         Dim Dname As String = MytextBox1._text
         Dim vili As New ViliDate
         vili._Input = LCase(Dname)
-        vili._Reg = "^[a-z0-9][a-z0-9\-]{0,60}[a-z0-9][.com|.net|.org|.cc|.cn|.tv]+$"
+        vili._Reg = "^[a-z0-9][a-z0-9\-]{0,60}[a-z0-9](\.com|\.net|\.org|\.cc|\.cn|\.tv)$"
         If vili.vilidate Then
 
             Dim doth As New DomainQ(Dname)
@@ -157,7 +157,8 @@ Public Class RushRun
         Dim Plist As New cIni(Application.StartupPath & "\RushList.ini", "DomainList")
         Plist.WriteValue("DomainList", re.Dname, re.ToStr)
         MsgBox(re.Dname & "添加成功")
-        LoadList()
+        ' This runs on the lookup's thread, so the list is reloaded on the form's own thread.
+        Me.Invoke(New MethodInvoker(AddressOf LoadList))
     End Sub
 
     Private Sub NewBtn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewBtn1.Click

@@ -3,7 +3,7 @@ Public Class SelectDomain
     '定义一个事件
     Public Event MyEvent(ByVal nReturn As String)
     Dim InputStr As String   '输入的Str
-    Dim DtypeF As Integer    '第一类型 1：纯字母 2：纯数字 3：数字+字母 4：全部
+    Dim DtypeF As Integer    '第一类型 1：纯数字 2：纯字母 3：数字+字母 4：全部
     Dim DtypeB As String     '后缀名
     Dim Dleng As Integer     '长度
 
@@ -47,10 +47,10 @@ Public Class SelectDomain
         Dim nStr As String
         nStr = CStr(ReplaceI(str))
         If Len(nStr) = 0 Then
-            DoTypeF = 1      '纯字母
+            DoTypeF = 1      '纯数字
         Else
             If Len(nStr) = Len(str) Then
-                DoTypeF = 2  '纯数字
+                DoTypeF = 2  '纯字母
             Else
                 DoTypeF = 3  '数字加字母
             End If

@@ -18,13 +18,14 @@ Public Class SingleDomain
         Dim DomainInfo As String = Right(NowDomain, Len(NowDomain) - Len(Domain))
         Dim istrr As Integer = 0
         '获取注册状态
-        Dim isReg As String = myDoCmd.DoMainIsReg(Domain)
+        myDoCmd = New domain(Domain)
+        Dim isReg As String = myDoCmd.DoMainIsReg()
         Dim regStr As String = "已被注册"
         Dim crStr As String = "未知", upStr As String = "未知", exStr As String = "未知"
-        If isReg = "no" Then
+        If InStr(isReg, "未被注册") > 0 Then
             regStr = "未被注册"
-            ' A "no" answer is overridden when the second check returns "reg".
-            If GetCnIsReg(NowDomain) = "reg" Then regStr = "已被注册"
+            ' A free answer is overridden when the second check finds the name registered.
+            If GetCnIsReg(Domain) = "reg" Then regStr = "已被注册"
         Else
             regStr = "已被注册"
         End If
@@ -40,7 +41,7 @@ Public Class SingleDomain
             Dim isReg As String = myDoCmd.DoMainIsReg()
             Dim regStr = "no"
             Dim crStr As String = "未知", upStr As String = "未知", exStr As String = "未知"
-            If isReg = "no" Then
+            If InStr(isReg, "未被注册") > 0 Then
                 regStr = "未被注册"
                 If GetCnIsReg(NowDomain) = "reg" Then regStr = "已被注册"
             Else
@@ -48,28 +49,27 @@ Public Class SingleDomain
                 regStr = "已被注册"
                 '获取三时间
                 Dim tFields As Array
-                ' Here field 0 is the update date, 1 the creation date and 2 the expiry date.
-                ' TroDomain reads creation, update and expiry from fields 1 to 3 instead.
+                ' As in TroDomain, fields 1 to 3 are the creation, update and expiry dates, each
+                ' "-" when the reply had none.
                 tFields = Split(isReg, "|")
-                If UBound(tFields) >= 2 Then
+                If UBound(tFields) >= 3 Then
                     crStr = tFields(1)
-                    ' This parses as (crStr = "CRERR") = False, i.e. the value is not the error
-                    ' marker. A value CDate cannot read throws and produces the all-失败 line.
-                    If crStr = "CRERR" = False Then
+                    ' A value CDate cannot read throws and produces the all-失败 line.
+                    If crStr <> "-" Then
                         Dim nowTime As Date = CDate(crStr)
                         crStr = Format$(CDate(nowTime), "yyyy年MM月dd日").ToString
                     Else
                         crStr = "获取失败"
                     End If
-                    upStr = tFields(0)
-                    If upStr = "UPERR" = False Then
+                    upStr = tFields(2)
+                    If upStr <> "-" Then
                         Dim nowTime As Date = CDate(upStr)
                         upStr = Format$(CDate(nowTime), "yyyy年MM月dd日").ToString
                     Else
                         upStr = "获取失败"
                     End If
-                    exStr = tFields(2)
-                    If exStr = "EXERR" = False Then
+                    exStr = tFields(3)
+                    If exStr <> "-" Then
                         Dim nowTime As Date = CDate(exStr)
                         exStr = Format$(CDate(nowTime), "yyyy年MM月dd日").ToString
                     Else

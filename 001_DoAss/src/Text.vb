@@ -20,15 +20,16 @@ Public Class Text
         ' One GetStr event is raised per line, then RunOver. A RunOver value of "RunOver" instead
         ' of "" signals a read error.
         Try
-            Dim sr As New StreamReader(FileName)
-            Dim line As String = ""
-            Do
-                line = sr.ReadLine()
-                If Not line Is Nothing Then
-                    RaiseEvent MyEvent("GetStr", line)
-                End If
+            Using sr As New StreamReader(FileName)
+                Dim line As String = ""
+                Do
+                    line = sr.ReadLine()
+                    If Not line Is Nothing Then
+                        RaiseEvent MyEvent("GetStr", line)
+                    End If
 
-            Loop While Not line Is Nothing
+                Loop While Not line Is Nothing
+            End Using
             RaiseEvent MyEvent("RunOver", "")
         Catch ex As Exception
             RaiseEvent MyEvent("RunOver", "RunOver")

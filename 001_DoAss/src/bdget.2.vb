@@ -46,8 +46,10 @@ Partial Module BdGet
                 OutStr = ""
             Case "’"
                 OutStr = ""
-            Case """: str = """
-            Case """: str = """
+            Case ChrW(&H201C)
+                OutStr = ""
+            Case ChrW(&H201D)
+                OutStr = ""
             Case "〔"
                 OutStr = ""
             Case "〕"

@@ -501,6 +501,7 @@ Partial Public Class Doass
                     Else
                         CType(Panel1.Controls(ctrIndex), MyWebBox)._IsLog = Setting.IsLog
                         CType(Panel1.Controls(ctrIndex), MyWebBox)._IsVip = Setting.IsVip
+                        CType(Panel1.Controls(ctrIndex), MyWebBox)._WebUrl = "http://www.softsite.example/softcilent/myinfotemp.asp?userid=" & Setting.User & "&password=" & New Ford().MD5Y(Setting.Password, 32)
                         CType(Panel1.Controls(ctrIndex), MyWebBox).Reload()
                         Panel1.Controls(ctrIndex).BringToFront()
                     End If
@@ -528,6 +529,7 @@ Partial Public Class Doass
                     Else
                         CType(Panel1.Controls(ctrIndex), MyWebBox)._IsLog = Setting.IsLog
                         CType(Panel1.Controls(ctrIndex), MyWebBox)._IsVip = Setting.IsVip
+                        CType(Panel1.Controls(ctrIndex), MyWebBox)._WebUrl = "http://www.softsite.example/softcilent/MydlistTemp.asp?userid=" & Setting.User & "&password=" & New Ford().MD5Y(Setting.Password, 32)
                         CType(Panel1.Controls(ctrIndex), MyWebBox).Reload()
                         Panel1.Controls(ctrIndex).BringToFront()
                     End If
@@ -554,6 +556,7 @@ Partial Public Class Doass
                     Else
                         CType(Panel1.Controls(ctrIndex), MyWebBox)._IsLog = Setting.IsLog
                         CType(Panel1.Controls(ctrIndex), MyWebBox)._IsVip = Setting.IsVip
+                        CType(Panel1.Controls(ctrIndex), MyWebBox)._WebUrl = "http://www.softsite.example/softcilent/userbillTemp.asp?userid=" & Setting.User & "&password=" & New Ford().MD5Y(Setting.Password, 32)
                         CType(Panel1.Controls(ctrIndex), MyWebBox).Reload()
                         Panel1.Controls(ctrIndex).BringToFront()
                     End If

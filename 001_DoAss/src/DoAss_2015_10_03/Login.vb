@@ -128,7 +128,9 @@ Public Class Login
         Tr.Start()
     End Sub
     Private Sub getSession_MyEvents(re As String)
-        If re <> "" Then
+        ' A closed form stops the polling.
+        If IsDisposed Then Exit Sub
+        If InStr(re, "|") > 0 Then
             Dim fun As New CloseHandler(AddressOf CloseMe)
             Dim Sub_re As String = Left(re, InStr(re, "|") - 1)
             Setting.User = re.Replace(Sub_re & "|", "")

@@ -64,6 +64,8 @@ Public Class UpSoft
 
     Private Sub myWebclient_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles myWebclient.DownloadFileCompleted
         On Error Resume Next
+        ' A failed download ends the update, so no missing or partial program is started.
+        If e.Error IsNot Nothing Then Me.Close() : Exit Sub
         RunNums = RunNums + 1
         FileName = SBarr(RunNums)
         If RunNums > FileNums And RunTimes = False Then
