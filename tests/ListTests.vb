@@ -67,6 +67,7 @@ Public Class ListTests
         f.Button1.PerformClick()
         f.TextBox1.Text = "zzqx"
         f.Button1.PerformClick()
+        Assert.True(Ui.WaitFor(Function() f.DataGridView2.Rows.Count >= 2, 60))
         Ui.Drain(5)
         Assert.Equal({"zzqx.com", "zzqx.net"}, f.DataGridView2.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)).OrderBy(Function(s) s))
 

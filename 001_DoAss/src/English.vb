@@ -168,8 +168,8 @@ Public Class English
         Dim xxx As New NewDoTh(InputStr, "英语域名查询结果")
         MyDelegate = New Threading.ThreadStart(AddressOf xxx.AllRun)
         MyThread = New Threading.Thread(MyDelegate)
-        MyThread.Start()
         AddHandler xxx.MyEvent, AddressOf Me.MyRule_MyEvent
+        MyThread.Start()
     End Sub
     Private Sub MyRule_MyEvent(ByVal re As String)
         Try

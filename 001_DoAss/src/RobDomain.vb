@@ -86,8 +86,8 @@ Public Class RobDomain
 
         MyDelegate = AddressOf RobDt.QueryRun
         MyThread = New Threading.Thread(MyDelegate)
-        MyThread.Start()
         AddHandler RobDt.MyEvent, AddressOf MyRule_MyEvent
+        MyThread.Start()
 
 
     End Sub

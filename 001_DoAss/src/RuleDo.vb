@@ -87,8 +87,8 @@ Public Class RuleDo
         myDo = New NewDoTh(RunStr, "规则查询未注册域名")
         MyDelegate = New ThreadStart(AddressOf myDo.AllRun)
         MyThread = New Thread(MyDelegate)
-        MyThread.Start()
         AddHandler myDo.MyEvent, AddressOf MyRule_MyEvent  '处理完成的信号
+        MyThread.Start()
     End Sub
     Private Sub MyRule_MyEvent(ByVal re As String)
         Try

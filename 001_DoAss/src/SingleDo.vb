@@ -86,9 +86,9 @@ Public Class SingleDo
 
         MyDelegate = AddressOf DoTh.AllRun '声明线程委托对象,用来(实例化)后面绑定
         MyThread = New Thread(MyDelegate)  '实例化线程对象,并且捆绑一个方法到该线程
+        AddHandler DoTh.MyEvent, AddressOf MyRule_MyEvent
         MyThread.Start()
 
-        AddHandler DoTh.MyEvent, AddressOf MyRule_MyEvent
 
         '''''子线程代码---------
     End Sub

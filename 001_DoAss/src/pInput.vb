@@ -81,8 +81,8 @@ Public Class pInput
         myRule = New NewDoTh(NewStr, "输入查询未注册域名")
         MyDelegate = New System.Threading.ThreadStart(AddressOf myRule.AllRun)
         MyThread = New System.Threading.Thread(MyDelegate)
-        MyThread.Start()
         AddHandler myRule.MyEvent, AddressOf MyRule_MyEvent
+        MyThread.Start()
     End Sub
 
     ''' <summary>

@@ -266,8 +266,8 @@ Public Class pinyin
         MyPinyin = New NewDoTh(InputStr, "拼音域名查询结果")
         MyDelegate = New ThreadStart(AddressOf MyPinyin.AllRun)
         MyThread = New Thread(MyDelegate)
-        MyThread.Start()
         AddHandler MyPinyin.MyEvent, AddressOf MyRule_MyEvent
+        MyThread.Start()
 
 
     End Sub
