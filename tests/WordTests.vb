@@ -31,6 +31,16 @@ Public Class WordTests
         Assert.Contains("iba.com", f.NoDoList.Items.Cast(Of String)())
         f.Button3.PerformClick()
         Assert.Equal(f.NoDoList.Items.Count, Saved("拼音域名查询结果").Length)
+
+        ' ABAB on two syllable groups is not offered yet: its notice ends the query.
+        Ui.Raise(group.Label2, "Click")
+        Dim pattern As otherSet = f.GetType().GetField("PinYin3", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+        Ui.Raise(pattern.Label6, "Click")
+        Assert.True(Ui.WaitFor(Function() f.PinYinSelType.Text = "{|P2|P1}*{ABAB}"))
+        f.Button2.PerformClick()
+        Assert.True(Ui.Said("该功能正在开发中"))
+        Ui.Drain(3)
+        Assert.Equal(names, f.DataGridView2.Rows.Count)
         f.Close()
     End Sub
 
