@@ -23,9 +23,13 @@ Public Class PageTests
         Assert.Contains("google,google.com,已经注册", IO.File.ReadAllText(csv))
 
         Ui.Raise(f.SingelCheck1.Controls.OfType(Of DoAss.CheckBox)().Single(), "Click")
+        ' A new query while one runs: only its own names reach the grid.
+        f.TextBox1.Text = "alpha bravo charlie delta"
+        Ui.Raise(f.NewBtn2, "Click")
         f.TextBox1.Text = "ilove replicate"
         Ui.Raise(f.NewBtn2, "Click")
-        Assert.True(Ui.WaitFor(Function() f.DataGridView2.Rows.Count = 3, 60))
+        Assert.True(Ui.WaitFor(Function() f.DataGridView2.Rows.Count >= 3, 60))
+        Ui.Drain(5)
         Assert.Equal({"ilove.net", "replicate.com", "replicate.net"}, Names(f.DataGridView2).OrderBy(Function(s) s))
     End Sub
 
