@@ -51,7 +51,6 @@ Public Class BgDraw
         Dim myBrush As SolidBrush
         Dim myFont As Font
         Dim fsBrush As SolidBrush
-        Dim TextRect As RectangleF
         Dim fr As Rectangle '源矩形区域
         Dim tor As Rectangle '目标矩形区域
         Try
@@ -60,7 +59,6 @@ Public Class BgDraw
             g.SmoothingMode = SmoothingMode.HighQuality
             myBrush = New SolidBrush(Color.FromArgb(116, 154, 191))
             g.FillRectangle(myBrush, 0, 0, Myw, Myh)
-            TextRect = New RectangleF(0, 0, Myw, Myh)
             ' The outer border sits on the last pixel row and column and the inner one is inset by
             ' one. For a 1024 px width, they cover 0..1023 and 1..1022.
             g.DrawRectangle(New Pen(Color.FromArgb(77, 112, 150)), 0, 0, Myw - 1, Myh - 1)

@@ -169,14 +169,10 @@ Public Class FormSet
         ' Without rs, only a press in the top 50 px drags.
         Dim nun As Integer
         If rs Then '可缩放
-            Dim newx As Integer
-            Dim newy As Integer
-            newy = y
-            newx = x
-            ' aa and bb mark where the right and bottom bands begin. An 800 px wide form has its
-            ' right band past x=792.
-            Dim aa As Integer = forms.Width - 8
-            Dim bb As Integer = forms.Height - 8
+            ' RightBand and BottomBand mark where the right and bottom bands begin. An 800 px wide
+            ' form has its right band past x=792.
+            Dim RightBand As Integer = forms.Width - 8
+            Dim BottomBand As Integer = forms.Height - 8
             Dim nums(7) As Integer 'SendMessage过程用到的参数(这个是根据微软的代码写的)
             ' These are hit-test codes for WM_NCLBUTTONDOWN. Their order must match nun below: 0
             ' left, 1 top-left, 2 top, 3 top-right, 4 right, 5 bottom-right, 6 bottom, 7
@@ -189,28 +185,28 @@ Public Class FormSet
             nums(5) = &H11
             nums(6) = &HF
             nums(7) = &H10
-            If newx < 8 And newy >= 8 And newy <= bb Then
+            If x < 8 And y >= 8 And y <= BottomBand Then
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.SizeWE
                 nun = 0
-            ElseIf newx < 8 And newy < 8 Then
+            ElseIf x < 8 And y < 8 Then
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.SizeNWSE
                 nun = 1
-            ElseIf newx >= 8 And newy < 8 And newx < aa Then
+            ElseIf x >= 8 And y < 8 And x < RightBand Then
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.SizeNS
                 nun = 2
-            ElseIf newx > aa And newy < 8 Then
+            ElseIf x > RightBand And y < 8 Then
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.SizeNESW
                 nun = 3
-            ElseIf newx > aa And newy >= 8 And newy <= bb Then
+            ElseIf x > RightBand And y >= 8 And y <= BottomBand Then
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.SizeWE
                 nun = 4
-            ElseIf newx > aa And newy > bb Then
+            ElseIf x > RightBand And y > BottomBand Then
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.SizeNWSE
                 nun = 5
-            ElseIf newx <= aa And newy > bb And newx >= 8 Then
+            ElseIf x <= RightBand And y > BottomBand And x >= 8 Then
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.SizeNS
                 nun = 6
-            ElseIf newx < 8 And newy > bb Then
+            ElseIf x < 8 And y > BottomBand Then
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.SizeNESW
                 nun = 7
             End If
@@ -221,10 +217,10 @@ Public Class FormSet
                     ' Mouse capture is released first so the system's move or size loop can take
                     ' over the press.
                     Call ReleaseCapture()
-                    Call SendMessage(CInt(forms.Handle), WM_NCLBUTTONDOWN, 2, 0) 'ncButtonDown  
+                    Call SendMessage(forms.Handle, WM_NCLBUTTONDOWN, 2, 0) 'ncButtonDown  
                 Else
                     Call ReleaseCapture()
-                    Call SendMessage(CInt(forms.Handle), WM_NCLBUTTONDOWN, nums(nun), 0)
+                    Call SendMessage(forms.Handle, WM_NCLBUTTONDOWN, nums(nun), 0)
                 End If
             End If
         Else

@@ -1,6 +1,6 @@
 Public Class TopMenuLi
     Private maxMenuNum As Integer = 4
-    Private Images As New List(Of MenuValue)
+    Private Menus As New List(Of MenuValue)
 
     Event MenuAct(ByVal re As Integer)
     Private SelId As Integer = 1
@@ -19,8 +19,8 @@ Public Class TopMenuLi
     ''' <param name="val"></param>
     ''' <remarks></remarks>
     Public Sub AddMenu(val As MenuValue)
-        Images.Add(val)
-        maxMenuNum = Images.Count
+        Menus.Add(val)
+        maxMenuNum = Menus.Count
         ShowMenu()
     End Sub
     Private Sub TopMenuLi_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -33,30 +33,29 @@ Public Class TopMenuLi
             Me.Controls(0).Dispose()
         Loop
         Me.Controls.Clear()
-        Dim mw, Lm, n, Fm As Integer
-        Dim Hs As Integer
-        mw = Me.Width : Fm = Me.Height
-        Lm = Int(mw / maxMenuNum)
+        Dim MenuWidth, n As Integer
+        Dim LastWidth As Integer
+        MenuWidth = Int(Me.Width / maxMenuNum)
         ' The last button takes the leftover pixels so the row fills the width exactly: width 103
         ' with 4 buttons gives 25, 25, 25 and 28.
-        Hs = mw - Lm * (maxMenuNum - 1)
+        LastWidth = Me.Width - MenuWidth * (maxMenuNum - 1)
         For n = 1 To maxMenuNum
             Dim NewMenu As New ZenleTor.TopMenu
             AddHandler NewMenu.MyEvents, AddressOf NewMenu_MyEvents
             If n < maxMenuNum Then
-                NewMenu.Width = Lm
+                NewMenu.Width = MenuWidth
             Else
-                NewMenu.Width = Hs
+                NewMenu.Width = LastWidth
             End If
-            NewMenu.Height = Fm
+            NewMenu.Height = Me.Height
             NewMenu._BtnId = n
-            NewMenu.Left = Lm * (n - 1)
+            NewMenu.Left = MenuWidth * (n - 1)
             If SelId = n Then NewMenu._IsSel = True
             ' Before any item is added there are four buttons, and a button without a matching
             ' item has no icon or caption.
             Try
-                NewMenu._bIco = Images(n - 1)._img
-                NewMenu._MyLabelT = Images(n - 1)._lab
+                NewMenu._bIco = Menus(n - 1)._img
+                NewMenu._MyLabelT = Menus(n - 1)._lab
             Catch ex As Exception
 
             End Try

@@ -25,7 +25,7 @@ Public Class FormCtrl
     Dim From_Cls_Normal As Rectangle
     Dim From_Cls_Hover As Rectangle
     Dim From_Cls_Down As Rectangle
-    Dim NowCtl As String
+    Dim NowCtl As CtlType
     Dim NowCtrAct As Integer
 
     Dim MouseSta As Integer '记录鼠标状态 0：离开 1：在按钮上 2：按在按钮上
@@ -65,9 +65,9 @@ Public Class FormCtrl
             ' 102 px, type 1 shows two in 73 px, and type 2 shows close alone in 44 px.
             Me.Height = 21
             Select Case NowCtl
-                Case 0
+                Case CtlType.max
                     Me.Width = 102
-                Case 1
+                Case CtlType.min
                     Me.Width = 73
                 Case Else
                     Me.Width = 44
@@ -89,7 +89,7 @@ Public Class FormCtrl
         DrawBtnNormal()
     End Sub
     Private Sub FormCtrl_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles Me.MouseLeave
-        MouseSta = 0
+        MouseSta = MouSta.MouseLeave
         DrawBtnNormal()
     End Sub
 
@@ -105,11 +105,11 @@ Public Class FormCtrl
         g.SmoothingMode = SmoothingMode.HighQuality
         Dim mya As Image = My.Resources.Form
         Select Case NowCtl
-            Case 0
+            Case CtlType.max
                 fr = New Rectangle(0, 0, 102, 21) '源区域 
                 tor = New Rectangle(0, 0, 102, 21) '目标区域
                 g.DrawImage(mya, tor, fr, GraphicsUnit.Pixel)
-            Case 1
+            Case CtlType.min
                 ' Type 1 joins the first button, 30 px wide, to the last 43 px of the sprite
                 ' starting at x=59; 30 + 43 = 73 matches the width set in _type.
                 fr = New Rectangle(0, 0, 30, 21) '源区域 
@@ -120,7 +120,7 @@ Public Class FormCtrl
                 tor = New Rectangle(30, 0, 43, 21) '目标区域
                 g.DrawImage(mya, tor, fr, GraphicsUnit.Pixel)
 
-            Case 2
+            Case CtlType.cls
                 fr = New Rectangle(58, 0, 44, 21) '源区域 
                 tor = New Rectangle(0, 0, 44, 21) '目标区域
                 g.DrawImage(mya, tor, fr, GraphicsUnit.Pixel)
@@ -129,7 +129,7 @@ Public Class FormCtrl
         ' The hover or pressed overlay is drawn only when MouseSta is 1 or 2, so ActFrRect and
         ' ActToRect must already hold that button's areas.
         Select Case MouseSta
-            Case 1, 2
+            Case MouSta.MouseOn, MouSta.MouseClick
                 g.DrawImage(mya, ActToRect, ActFrRect, GraphicsUnit.Pixel)
         End Select
         Me.BackgroundImage = MyImg
@@ -146,9 +146,9 @@ Public Class FormCtrl
         Dim BtnX() As Integer = {0, 30, 58, 102} '图中 最小化、最大化、关闭 的起止位置
         Dim Lefts() As Integer
         Select Case NowCtl
-            Case 0
+            Case CtlType.max
                 Lefts = New Integer() {0, 30, 58}
-            Case 1
+            Case CtlType.min
                 Lefts = New Integer() {0, -1, 30}
             Case Else
                 Lefts = New Integer() {-1, -1, 0}
@@ -159,7 +159,7 @@ Public Class FormCtrl
                 Exit For
             End If
         Next
-        If e.Button = MouseButtons.Left Then MouseSta = 2 Else MouseSta = 1
+        If e.Button = MouseButtons.Left Then MouseSta = MouSta.MouseClick Else MouseSta = MouSta.MouseOn
         Dim w As Integer = BtnX(NowBtn + 1) - BtnX(NowBtn)
         ActFrRect = New Rectangle(BtnX(NowBtn), 21 * MouseSta, w, 21)
         ActToRect = New Rectangle(Lefts(NowBtn), 0, w, 21)
@@ -167,7 +167,7 @@ Public Class FormCtrl
     End Sub
 
     Private Sub FormCtrl_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Me.MouseUp
-        MouseSta = 1
+        MouseSta = MouSta.MouseOn
         DrawBtnNormal()
         If e.Button = MouseButtons.Left Then BtnAct()
     End Sub
@@ -178,16 +178,16 @@ Public Class FormCtrl
     ''' </summary>
     Private Sub BtnAct()
         Select Case NowBtn
-            Case 0
+            Case CtrAct.min
                 Me.FindForm().WindowState = FormWindowState.Minimized
-            Case 1
+            Case CtrAct.max
                 If FindForm.WindowState = FormWindowState.Maximized Then
                     Me.FindForm().WindowState = FormWindowState.Normal
                 Else
                     Me.FindForm().WindowState = FormWindowState.Maximized
                 End If
 
-            Case 2
+            Case CtrAct.cls
                 ' When IsClo is true the form closes without asking. Otherwise Yes closes, No
                 ' hides the form to the tray, and Cancel does nothing.
                 If IsClo Then
