@@ -28,7 +28,7 @@ Public Class Form1
     Dim OldTime As Long = GetTickCount()
     Dim OldSize As Double = 0
     Dim Tspeed As Double = 100
-    Private SBarr As Array
+    Private UpdateList As Array
     Private Sub UpData_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
         Me.Width = My.Resources.updataBg.Width
@@ -44,12 +44,12 @@ Public Class Form1
         Dim htmlGetter As New GetHtml
         Const url As String = "http://updates.example/softdown/update.html"
         Dim webstr As String = htmlGetter.GetHTML(url, "GB2312")
-        SBarr = Split(webstr, "|")
-        If UBound(SBarr) < 2 Then MsgBox("无法获取更新列表：" & webstr) : Me.Close() : Exit Sub
+        UpdateList = Split(webstr, "|")
+        If UBound(UpdateList) < 2 Then MsgBox("无法获取更新列表：" & webstr) : Me.Close() : Exit Sub
         RunNums = 2
-        FileName = SBarr(RunNums)
+        FileName = UpdateList(RunNums)
         MainFileName = FileName
-        FileNums = UBound(SBarr)
+        FileNums = UBound(UpdateList)
         UpdataStar()
     End Sub
 
@@ -81,7 +81,7 @@ Public Class Form1
         If e.Error IsNot Nothing Then MsgBox("下载失败：" & FileName & " " & e.Error.Message) : Me.Close() : Exit Sub
         RunNums += 1
         If RunNums <= FileNums Then
-            FileName = SBarr(RunNums)
+            FileName = UpdateList(RunNums)
             Call UpdataStar()
         Else
             Dim mainPath As String = Application.StartupPath & "\" & Replace(MainFileName, "/", "\")
@@ -103,8 +103,6 @@ Public Class Form1
     End Function
 
     Private Sub myWebclient_DownloadProgressChanged(ByVal sender As Object, ByVal e As System.Net.DownloadProgressChangedEventArgs) Handles myWebclient.DownloadProgressChanged
-        Dim lngFileSize As Double
-        lngFileSize = e.TotalBytesToReceive
         m_lngDocSize = e.BytesReceived
         Dim intPrecent As Integer
         intPrecent = e.ProgressPercentage

@@ -35,7 +35,7 @@ Module Module1
             Exit Sub
         End If
         ReleaseCapture()
-        SendMessage(TheForm.Handle, 161, 2&, 0&)
+        SendMessage(TheForm.Handle, WM_NCLBUTTONDOWN, 2, 0)
     End Sub
 
     Public Sub DoDragC(ByVal TheContrl As Control)
@@ -46,7 +46,7 @@ Module Module1
         '返回：无
         '--------------------------------------------
         ReleaseCapture()
-        SendMessage(TheContrl.Handle, 161, 2&, 0&)
+        SendMessage(TheContrl.Handle, WM_NCLBUTTONDOWN, 2, 0)
     End Sub
 
 
@@ -100,7 +100,7 @@ Module Module1
     End Function
 
     Public Function TIMEFILE()
-        TIMEFILE = Format(Now(), "yyyyMMddHHmmssffff").ToString & ".txt"
+        TIMEFILE = Format(Now(), "yyyyMMddHHmmssffff") & ".txt"
     End Function
 
     Public Sub ShowHideForm(ByVal Form1 As Form, ByVal Form2 As Form)
