@@ -109,7 +109,6 @@ Public Class English
         '----------------------------
     End Sub
     Private Sub LblControlArrayClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim ThisK As Integer = 0
         Dim i As Integer
         i = DirectCast(sender, Label).TabIndex
         ' The length label (0) and the ten-letter label (10) both fall to 0 here, so clicking
@@ -165,10 +164,10 @@ Public Class English
         ' The string layout is prefix list, ",,||", names, "|", suffixes. With ".com|" the suffix
         ' part becomes ".com,".
         InputStr = TextBox1.Text & ",,||" & DoingStr & "|" & Tlds
-        Dim xxx As New NewDoTh(InputStr, "英语域名查询结果")
-        MyDelegate = New Threading.ThreadStart(AddressOf xxx.AllRun)
+        Dim MyEnglish As New NewDoTh(InputStr, "英语域名查询结果")
+        MyDelegate = New Threading.ThreadStart(AddressOf MyEnglish.AllRun)
         MyThread = New Threading.Thread(MyDelegate)
-        AddHandler xxx.MyEvent, AddressOf Me.MyRule_MyEvent
+        AddHandler MyEnglish.MyEvent, AddressOf Me.MyRule_MyEvent
         MyThread.Start()
     End Sub
     Private Sub MyRule_MyEvent(ByVal re As String)

@@ -99,7 +99,7 @@ Module GetDoOtr
     '求谷歌值
     Function GetGGValue(ByVal str)
 
-        Dim Tstr, mstr, tmpstr As String
+        Dim Tstr, mstr As String
         ' The pattern is case-sensitive, so callers lowercase the page first. The last match wins,
         ' and "rank_1:1:5" yields "5". No match returns "".
         mstr = "(rank_1:1:)\d{1,2}"
@@ -341,7 +341,7 @@ Module GetDoOtr
     Function GetDoLCT(ByVal domain)
         Dim mstr() As String
         Dim vOne, vTwo As String
-        Dim vThree, onelen, domainNums As Integer
+        Dim vThree, onelen As Integer
 
         ' The domain needs at least one ".", or mstr(1) throws. Only the first two labels are
         ' used, so "abc.com.cn" gives suffix "com".

@@ -59,12 +59,11 @@ Public Class GetHtmlNew
         ' The raw page is raised first with type "Code", then each link with type "Url".
         RaiseEvent GetEvents(tmpStr, "Code")
 
-        Dim tmpstr1, tmpstr2, mstr As String
+        Dim tmpstr2, mstr As String
         ' Stops at the first whitespace, ">" or double quote after at least one character. A
         ' leading quote is consumed, so href="x" still captures x, and the next line strips the
         ' quotes.
         mstr = "(<a href=)((.|\n)+?)(\s|>|\"")"
-        tmpstr1 = ""
         Dim tmpregex As New System.Text.RegularExpressions.Regex(mstr)
         Dim sMatches As MatchCollection = tmpregex.Matches(tmpStr)
         For i As Integer = 0 To sMatches.Count - 1

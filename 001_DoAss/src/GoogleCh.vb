@@ -17,7 +17,7 @@ Module GoogleCh
             mi = i Mod 87
             cv = Mid(mc, mi, 1)
 
-            Dim oi, ac
+            Dim oi
             On Error Resume Next
             ' On Error Resume Next above lets the loop carry on if this line raises; intAL then
             ' keeps its value from the previous step.
@@ -37,7 +37,7 @@ Module GoogleCh
             Exit Function
         End If
 
-        Dim pw, module2, temp, r
+        Dim pw, module2, r
 
         ' pw is the bit that becomes the sign bit after shifting by n. Only the bits below it are
         ' multiplied, so the product cannot carry past 32 bits.
@@ -59,7 +59,7 @@ Module GoogleCh
         End If
 
 
-        Dim temp, module2, r
+        Dim module2, r
         ' The sign bit is cleared so integer division works as an unsigned shift. It is put back
         ' at bit (31-n) below, so sr(&H80000000, 31) returns 1.
         module2 = x And &H7FFFFFFF

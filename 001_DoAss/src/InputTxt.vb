@@ -140,7 +140,6 @@ Public Class InputTxt
 
     Private Sub DataGridView2_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellClick
         On Error Resume Next
-        Dim my As String = DataGridView2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString
         Dim myIndex As Integer = e.RowIndex
         Dim Re As String = DataGridView2.Rows(myIndex).Cells(3).Value.ToString
         ' The registration panel opens only for rows whose result reads unregistered.

@@ -86,7 +86,7 @@ Public Class Login
     End Sub
 
     Private Sub MyBtnList2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBtnList2.Click
-        Dim bt As Integer = ShowHideForm(Me, RegUser, -1)
+        ShowHideForm(Me, RegUser, -1)
     End Sub
 
     Private Sub Login_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -210,11 +210,11 @@ Public Class Login
         ' 服务器程序版本号
         Dim h As String = "http://www.domainhelper.example/softdown/update.html"
         Dim GetHtml As GetHtml = New GetHtml()
-        Dim aa As String = GetHtml.GetHTML(h, "GB2312")
-        Dim bb() As String = Split(aa, "|")
-        Dim cc As String = bb(0)
+        Dim UpdatePage As String = GetHtml.GetHTML(h, "GB2312")
+        Dim UpdateList() As String = Split(UpdatePage, "|")
+        Dim ServerBios As String = UpdateList(0)
         ' 本机版本号 小于 服务器版本号时
-        If IsNumeric(cc) AndAlso SoftBios < CDbl(cc) Then
+        If IsNumeric(ServerBios) AndAlso SoftBios < CDbl(ServerBios) Then
             Dim d As New DelegateHandler(AddressOf ShowUpdata)
             Me.Invoke(d, "me")
         End If

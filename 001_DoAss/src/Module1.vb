@@ -8,10 +8,10 @@ Module Module1
         ' A maximised window is not dragged.
         If TheForm.WindowState <> FormWindowState.Maximized Then
             ReleaseCapture()
-            ' &HA1 is WM_NCLBUTTONDOWN and 2 is the caption hit-test. Windows treats the press as
+            ' 2 is the caption hit-test for WM_NCLBUTTONDOWN. Windows treats the press as
             ' a title-bar grab and moves the window with the mouse. The capture must be released
             ' first, or the control keeps the mouse and the drag never starts.
-            SendMessage(TheForm.Handle, &HA1, 2, 0)
+            SendMessage(TheForm.Handle, WM_NCLBUTTONDOWN, 2, 0)
         End If
     End Sub
     ''' <summary>
@@ -20,7 +20,7 @@ Module Module1
     ''' </summary>
     Sub DoDragC(ByVal TheContrl As Control)
         ReleaseCapture()
-        SendMessage(TheContrl.Handle, &HA1, 2, 0)
+        SendMessage(TheContrl.Handle, WM_NCLBUTTONDOWN, 2, 0)
     End Sub
     Public Const HTLEFT = 10
     Public Const HTRIGHT = 11
@@ -39,14 +39,14 @@ Module Module1
     Function NowToStr()
         ' 18 digits: 4 for the year, 2 each for month through second, and 4 for fractions of a
         ' second. Calls within the same ten-thousandth of a second give the same string.
-        Return Format(Now(), "yyyyMMddHHmmssffff").ToString
+        Return Format(Now(), "yyyyMMddHHmmssffff")
     End Function
     Function TIMEOD()
         ' Each part is padded to two digits, e.g. 1:05:09 gives "010509".
         Return Right("00" & Hour(Now()), 2) & Right("00" & Minute(Now()), 2) & Right("00" & Second(Now()), 2)
     End Function
     Function TIMEFILE()
-        Return Format(Now(), "yyyyMMddHHmmssffff").ToString & ".csv"
+        Return Format(Now(), "yyyyMMddHHmmssffff") & ".csv"
     End Function
 
     Public NowBtnId As Integer = 0
@@ -56,7 +56,7 @@ Module Module1
         NowBtnId = Fid
         ' Forms are compared by Name, not by instance. Two different forms with the same Name are
         ' treated as the same, and -1 is returned.
-        If Form1.Name.ToString <> Form2.Name.ToString Then
+        If Form1.Name <> Form2.Name Then
             Form2.StartPosition = FormStartPosition.CenterScreen
             Form2.Show()
             Form1.Hide()
@@ -149,7 +149,7 @@ Module Module1
         Try
             ' CDate parses using the current culture. Anything it rejects shows as "-".
             Dim ssd As DateTime = CDate(theTime)
-            Return Format(ssd, "yyyy年MM月dd日").ToString
+            Return Format(ssd, "yyyy年MM月dd日")
         Catch ex As Exception
             Return "-"
         End Try

@@ -68,7 +68,7 @@ Public Class MyBtnList
     Private Sub BtnList_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
         NowPic = MypicH
         FormDraw()
-        RaiseEvent MyEvent(Me.Name.ToString)
+        RaiseEvent MyEvent(Me.Name)
     End Sub
     Private Sub FormDraw()
         Dim g As Graphics

@@ -136,7 +136,6 @@ Public Class NewDoTh
                 Dim RT As String = ""
                 For i As Integer = 0 To StrArrLen
                     Dim str As Array = Split(StrArrR(i), ",")
-                    Dim strRight = StrLen(i)
                     If i <> StrArrLen Then
                         Dim ps As Integer = Int(id / StrLen(i + 1))
                         RT = RT & str(ps)

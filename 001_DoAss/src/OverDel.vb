@@ -188,7 +188,7 @@ Partial Public Class OverDel
         ' then formatted back two different ways below.
         NowD = SumDay(NowBtnId)
 
-        FileName = Format(NowD, "yyyy-MM-dd").ToString
+        FileName = Format(NowD, "yyyy-MM-dd")
         FileName = FileName & ".txt"
 
         Dim Dopath As String = System.Windows.Forms.Application.StartupPath & "\每日下载待删除域名\"
@@ -206,7 +206,7 @@ Partial Public Class OverDel
 
         ' The remote file is named M-dd-yyyy and the local copy yyyy-MM-dd. A date of 1 July in a
         ' given year gives "7-01-<year>.txt" remotely and "<year>-07-01.txt" on disk.
-        DownUrl = Format(NowD, "M-dd-yyyy").ToString
+        DownUrl = Format(NowD, "M-dd-yyyy")
         DoFilePath = "http://www.namejet.com/download/" & DownUrl & ".txt"
 
         Try
@@ -318,11 +318,6 @@ Partial Public Class OverDel
     Private Sub DataGridView2_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellContentClick
         On Error Resume Next
         Dim DoBool As String
-        Dim NowCo, NowRo As Integer
-        Dim ThisDo As String
-        NowCo = e.ColumnIndex
-        NowRo = e.RowIndex
-        ThisDo = Me.DataGridView2.Rows(NowRo).Cells(1).Value.ToString
 
         DoBool = Me.DataGridView2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString
 

@@ -166,7 +166,7 @@ Public Class RobDomain
             Dim GcomV0 As New DelegateHandler(AddressOf DoRegFn)
             Me.Invoke(GcomV0, ResDomain)
         End If
-        RobLog = RobLog & vbNewLine & "::::" & ResDomain & "::::" & ResStatus & ":" & Format(Now(), "HHmmssffff").ToString
+        RobLog = RobLog & vbNewLine & "::::" & ResDomain & "::::" & ResStatus & ":" & Format(Now(), "HHmmssffff")
         If RobLog.Length > 600 Then
             RobLog = Strings.Right(RobLog, 600)
         End If
@@ -257,7 +257,7 @@ Public Class RobDomain
     Private Sub ShowStr(ByVal str As String)
         Dim kkp As String
         kkp = TextBox3.Text
-        kkp = str & ":::" & Format(Now(), "HHmmssffff").ToString & vbNewLine & kkp
+        kkp = str & ":::" & Format(Now(), "HHmmssffff") & vbNewLine & kkp
         If Len(kkp) > 500 Then
             kkp = Strings.Left(kkp, 500)
         End If

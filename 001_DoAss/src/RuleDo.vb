@@ -117,7 +117,7 @@ Public Class RuleDo
         Dim xfD As String = cList(3)
         Dim ddD As String = cList(4)
         ' Serial is one-based: the third result gets "3".
-        ReList.Add(New Customer(CStr(DoNums - 1 + 1), Str1, "查询完成", zt, FormatDate(zcD), FormatDate(xfD), FormatDate(ddD), "", "", ""))
+        ReList.Add(New Customer(CStr(DoNums), Str1, "查询完成", zt, FormatDate(zcD), FormatDate(xfD), FormatDate(ddD), "", "", ""))
         ' RowCount must grow only after ReList.Add, since CellValueNeeded reads ReList(e.RowIndex)
         ' for the new row at once.
         DataGridView2.RowCount = DoNums
@@ -125,7 +125,6 @@ Public Class RuleDo
 
     Private Sub DataGridView2_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellClick
         On Error Resume Next
-        Dim SelDmain As String = DataGridView2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString
         Dim Rowin As Integer = e.RowIndex
         Dim Switchs As String = DataGridView2.Rows(Rowin).Cells(3).Value.ToString
         ' Column 3 holds the status and column 1 the domain name. Only free names open

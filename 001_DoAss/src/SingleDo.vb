@@ -68,7 +68,6 @@ Public Class SingleDo
         DoNums = 0
         DataGridView2.Rows.Clear()
         InputStr = TextBox1.Text
-        Dim inum As Integer = UBound(WhoisArr, 1)
 
         Dim abDo As String
         abDo = Me.TextBox1.Text
@@ -147,7 +146,6 @@ Public Class SingleDo
         On Error Resume Next
         Dim Dnstr As String
         Dim RowDomain As String
-        Dim xrow As Integer = e.ColumnIndex
         Dim xRowred As Integer = e.RowIndex
         RowDomain = DataGridView2.Rows(xRowred).Cells(1).Value.ToString '当前被选中行的域名，选择单元格的行号对应域名的列表
         Dnstr = DataGridView2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString

@@ -114,8 +114,6 @@ Public Class baidu
     End Sub
     Private Sub DataGridView2_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellClick
         On Error Resume Next
-        Dim vc1 As String
-        vc1 = DataGridView2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString
         Dim rowId As Integer = e.RowIndex
         ' Column 3 holds the query result; only unregistered domains open NoRegDoBox1.
         Dim Isde As String = DataGridView2.Rows(rowId).Cells(3).Value.ToString

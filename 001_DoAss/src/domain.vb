@@ -324,8 +324,7 @@ Public Class domain
     ''' </summary>
     Private Function DNSLookup(ByVal hostname As String) As Object
         Try
-            Dim ip As IPHostEntry
-            ip = Dns.GetHostEntry(hostname)
+            Dns.GetHostEntry(hostname)
             Return "-UPERR|-CRERR|-EXERR"
         Catch ex As Exception
             Return DoMainIsReg0(hostname)

@@ -180,33 +180,33 @@ Public Class myVscrollX
     Private Sub SelectAct(ByVal nid As String)
         ' nid is compared as text, so "07" matches no case.
         Select Case nid
-            Case CStr(0)
+            Case "0"
                 Me.Index.MyMouseN_Pic = My.Resources.LeftBtn00C
-            Case CStr(1)
+            Case "1"
                 Me.Singel.MyMouseN_Pic = My.Resources.LeftBtn01C
-            Case CStr(2)
+            Case "2"
                 Me.Rule.MyMouseN_Pic = My.Resources.LeftBtn02C
-            Case CStr(3)
+            Case "3"
                 Me.Input.MyMouseN_Pic = My.Resources.LeftBtn03C
-            Case CStr(4)
+            Case "4"
                 Me.Chinese.MyMouseN_Pic = My.Resources.LeftBtn04C
-            Case CStr(5)
+            Case "5"
                 Me.EnglishAct.MyMouseN_Pic = My.Resources.LeftBtn05C
-            Case CStr(6)
+            Case "6"
                 Me.BaiduAct.MyMouseN_Pic = My.Resources.LeftBtn21C
-            Case CStr(7)
+            Case "7"
                 Me.RDelete.MyMouseN_Pic = My.Resources.LeftBtn07C
-            Case CStr(8)
+            Case "8"
                 Me.ODelete.MyMouseN_Pic = My.Resources.LeftBtn08C
-            Case CStr(9)
+            Case "9"
                 Me.qiangzhu.MyMouseN_Pic = My.Resources.LeftBtn09C
-            Case CStr(10)
+            Case "10"
                 Me.Muban.MyMouseN_Pic = My.Resources.LeftBtn10C
-            Case CStr(11)
+            Case "11"
                 Me.Caiwu.MyMouseN_Pic = My.Resources.LeftBtn11C
-            Case CStr(12)
+            Case "12"
                 Me.Dolist.MyMouseN_Pic = My.Resources.LeftBtn12C
-            Case CStr(13)
+            Case "13"
                 Me.Wenben.MyMouseN_Pic = My.Resources.LeftBtn20C
         End Select
     End Sub

@@ -123,12 +123,10 @@ Public Class newBtn
 
             sF.Alignment = System.Drawing.StringAlignment.Center
             sF.LineAlignment = System.Drawing.StringAlignment.Center
-            Dim w1 As Integer
             ' The fallback text is stored back, so _MyLabelT returns it afterwards.
             If MyLabelT = "" Then
                 MyLabelT = "按钮"
             End If
-            w1 = Len(MyLabelT) * 14
 
             ' The text box starts just right of the icon at 12 + (h - 24), is W - h wide, and is
             ' centred both ways.

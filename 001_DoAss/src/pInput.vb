@@ -44,7 +44,7 @@ Public Class pInput
         End With
     End Sub
     Private Sub pInput_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        Dim closeme As Integer = ShowHideForm(Me, CmdList, 0)
+        ShowHideForm(Me, CmdList, 0)
     End Sub
     Private Sub pInput_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
         Me.MoreDos1.Left = Me.RunBox.Width - 220
@@ -227,7 +227,6 @@ Public Class pInput
 
     Private Sub DataGridView2_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellClick
         On Error Resume Next
-        Dim str1 As String = Me.DataGridView2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString
         Dim row1 As Integer = e.RowIndex
         Dim rest1 As String = Me.DataGridView2.Rows(row1).Cells(3).Value.ToString
 
